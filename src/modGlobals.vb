@@ -1,0 +1,18 @@
+''' <summary>
+''' The program's shared objects. Those that the main window reads in its Load exist from the start;
+''' the windows and lists are set where the program creates them.
+''' </summary>
+Public Module modGlobals
+    Public myBroadCaster As New CBroadCaster
+    Public mySettings As New CSettings
+    Public myAppSettings As New CAppSettings
+    Public myPath As New CPath
+    Public myLogFile As New CLogFile
+
+    Public myImageList16 As ImageList
+    Public myImageList48 As ImageList
+    Public myImageList128 As ImageList
+
+    ''' <summary>End colour of the firmware-update header gradient.</summary>
+    Public colorPriretra As Color = Color.FromArgb(0, 84, 147)
+End Module
