@@ -52,4 +52,9 @@ Public Class CPath
         Return Path.Combine(Path_data, get_fileName_showInSettings())
     End Function
 
+
+    ''' <summary>Model, serial number and date, e.g. "APR500_00123456_20261215.alSettings".</summary>
+    Public Function getNewFileName_readerSettings(ByVal readerVersion As ReaderVersion) As String
+        Return String.Format("{0}_{1}_{2:yyyyMMdd}.alSettings", readerVersion.ReaderModelName, readerVersion.SerialNumber(False), Now)
+    End Function
 End Class
