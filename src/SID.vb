@@ -26,7 +26,9 @@ Public Enum SID
 End Enum
 
 Public Module modStrings
+    ''' <summary>A negative id stands for the caption of reader parameter "6.&lt;-id&gt;.0".</summary>
     Public Function _SID(ByVal stringId As SID) As String
+        If stringId < 0 Then Return getCaption("6." & -CInt(stringId) & ".0")
         Return getCaption("0." & CInt(stringId))
     End Function
 

@@ -46,7 +46,7 @@ Module Program
         {"QMenu0", "1,Read"}, {"QMenu1", "2,Memory"}, {"QMenu2", "0,"}, {"QMenu3", "0,"}, {"QMenu4", "0,"},
         {"QMenu5", "0,"}, {"QMenu6", "0,"}, {"QMenu7", "0,"}, {"QMenu8", "0,"}, {"QMenu9", "0,"}, {"QMenu10", "0,"},
         {"PrinterFormatFlags", "69"}, {"PrinterFontSize", "1"}, {"PrinterLineStartCharacter", "35"},
-        {"PrinterSeparatorCharacter", "59"}, {"PrinterTearOffLine", "1"},
+        {"PrinterSeparatorCharacter", "59"}, {"PrinterTearOffLine", "45"},
         {"PrinterHeader1", "My Farm"}, {"PrinterHeader2", ""}, {"PrinterHeader3", ""}, {"PrinterHeader4", ""},
         {"PrinterHeader5", ""}, {"PrinterHeader6", ""}, {"PrinterFooter1", ""}, {"PrinterFooter2", ""}}
 
