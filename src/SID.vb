@@ -23,6 +23,11 @@ Public Enum SID
     QUESTION_update_available
     ERROR_update_check_failed
     ERROR_update_download_failed
+    EID_FORMAT_reader
+    UPDATE_INTERVAL_never
+    UPDATE_INTERVAL_daily
+    UPDATE_INTERVAL_weekly
+    UPDATE_INTERVAL_monthly
 End Enum
 
 Public Module modStrings
@@ -58,6 +63,11 @@ Public Module modStrings
         registerSID(SID.QUESTION_update_available, "Version {0} is available. Download and install it?")
         registerSID(SID.ERROR_update_check_failed, "The update information could not be read")
         registerSID(SID.ERROR_update_download_failed, "The update could not be downloaded")
+        registerSID(SID.EID_FORMAT_reader, "The reader's download format")
+        registerSID(SID.UPDATE_INTERVAL_never, "Never")
+        registerSID(SID.UPDATE_INTERVAL_daily, "Daily")
+        registerSID(SID.UPDATE_INTERVAL_weekly, "Weekly")
+        registerSID(SID.UPDATE_INTERVAL_monthly, "Monthly")
 
         captionTable("6.51.0") = "Reading the settings from the reader..."
         captionTable("6.140.2") = "HDX"

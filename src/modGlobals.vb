@@ -9,6 +9,10 @@ Public Module modGlobals
     Public myPath As New CPath
     Public myLogFile As New CLogFile
 
+    Public myFormAlertList As FormAlertList
+    Public myFormLinkList As FormLinkList
+    Public myFormMemory As FormMemory
+
     Public myImageList16 As ImageList
     Public myImageList48 As ImageList
     Public myImageList128 As ImageList

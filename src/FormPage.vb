@@ -1,0 +1,108 @@
+''' <summary>
+''' A page of the main window, bound to its menu id: CMD_ACTIVATE with that id brings it to the
+''' front, and it announces itself with MSG_FORM_ACTIVATED. Its controls' captions are keyed by its
+''' form id.
+''' </summary>
+Public Class FormPage
+    Inherits Form
+
+    Protected ReadOnly m_id As Integer
+    Private WithEvents broadcaster As CBroadCaster = myBroadCaster
+    Friend ReadOnly LabelTitle As New Label With {.Dock = DockStyle.Top, .Height = 40, .Font = New Font(SystemFonts.DefaultFont.FontFamily, 14), .Tag = 1}
+
+    Public Sub New(ByVal menuId As Integer, ByVal formId As FormID, ByVal title As String)
+        m_id = menuId
+        Tag = formId
+        LabelTitle.Text = title
+        Controls.Add(LabelTitle)
+    End Sub
+
+    Private Sub broadcaster_BroadcastReceived(ByVal messageId As CBroadCaster.BroadcastMessageId, ByVal iParameter As Integer) Handles broadcaster.BroadcastReceived
+        handleBroadcast(messageId, iParameter)
+    End Sub
+
+    Protected Overridable Sub handleBroadcast(ByVal messageId As CBroadCaster.BroadcastMessageId, ByVal iParameter As Integer)
+        If messageId = CBroadCaster.BroadcastMessageId.CMD_ACTIVATE AndAlso iParameter = m_id Then Activate()
+    End Sub
+
+    Protected Overrides Sub OnActivated(ByVal e As EventArgs)
+        MyBase.OnActivated(e)
+        myBroadCaster.sendBroadCast(CBroadCaster.BroadcastMessageId.MSG_FORM_ACTIVATED, m_id)
+    End Sub
+
+    Public Overridable Sub registerCaptions()
+        registerCaptions_form(Me, Nothing, CStr(Tag))
+    End Sub
+
+    Public Overridable Sub setCaptions()
+        setCaptions_form(Me, Nothing)
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        broadcaster = Nothing
+        MyBase.Dispose(disposing)
+    End Sub
+
+    ''' <summary>A list view filling the page, with the given columns.</summary>
+    Protected Function addListView(ByVal ParamArray columns As ColumnHeader()) As ListView
+        Dim lv As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
+        lv.Columns.AddRange(columns)
+        Controls.Add(lv)
+        lv.BringToFront()
+        Return lv
+    End Function
+
+    ''' <summary>A column named after its field key, its caption keyed by its tag.</summary>
+    Protected Shared Function column(ByVal key As String, ByVal tag As Integer, ByVal text As String) As ColumnHeader
+        Return New ColumnHeader With {.Name = key, .Tag = tag, .Text = text, .Width = 120}
+    End Function
+End Class
+
+''' <summary>The alert list page.</summary>
+Public Class FormAlertList
+    Inherits FormPage
+    Friend ReadOnly ColumnHeaderAlertNumber As ColumnHeader = column("AN", 21, "Alert")
+    Friend ReadOnly ColumnHeaderAlertText As ColumnHeader = column("AT", 15, "Alert text")
+    Friend ReadOnly ListViewAlertList As ListView
+
+    Public Sub New(ByVal menuId As Integer)
+        MyBase.New(menuId, FormID.FID_ALERTLIST, "Alert list")
+        ListViewAlertList = addListView(column("SN", 10, "No."), ColumnHeaderAlertNumber, ColumnHeaderAlertText)
+    End Sub
+End Class
+
+''' <summary>The link list page: tag numbers and their visual ids.</summary>
+Public Class FormLinkList
+    Inherits FormPage
+    Friend ReadOnly ColumnHeaderLinkListEID As ColumnHeader = column("EID", 13, "Tag number")
+    Friend ReadOnly ColumnHeaderLinkListVID As ColumnHeader = column("VID", 14, "Visual ID")
+    Friend ReadOnly ColumnHeaderLinkListAlert As ColumnHeader = column("AN", 21, "Alert")
+    Friend ReadOnly ListViewLinkList As ListView
+
+    Public Sub New(ByVal menuId As Integer)
+        MyBase.New(menuId, FormID.FID_LINKLIST, "Link list")
+        ListViewLinkList = addListView(column("SN", 10, "No."), ColumnHeaderLinkListEID, ColumnHeaderLinkListVID, ColumnHeaderLinkListAlert)
+    End Sub
+End Class
+
+''' <summary>The recorded-data page.</summary>
+Public Class FormMemory
+    Inherits FormPage
+    Friend ReadOnly ColumnHeaderDate As ColumnHeader = column("DATE", 11, "Date")
+    Friend ReadOnly ColumnHeaderTime As ColumnHeader = column("TIME", 12, "Time")
+    Friend ReadOnly ColumnHeaderEID As ColumnHeader = column("EID", 13, "Tag number")
+    Friend ReadOnly ColumnHeaderVID As ColumnHeader = column("VID", 14, "Visual ID")
+    Friend ReadOnly ColumnHeaderAlert As ColumnHeader = column("AT", 15, "Alert")
+    Friend ReadOnly ColumnHeaderTagType As ColumnHeader = column("TT", 16, "Tag type")
+    Friend ReadOnly ColumnHeaderJdWeight As ColumnHeader = column("JDW", 17, "Weight")
+    Friend ReadOnly ColumnHeaderJdBarcode As ColumnHeader = column("JDB", 18, "Barcode")
+    Friend ReadOnly ColumnHeaderJdBarcodeType As ColumnHeader = column("JDBT", 19, "Barcode type")
+    Friend ReadOnly ColumnHeaderJdTemperature As ColumnHeader = column("JDT", 20, "Temperature")
+    Friend ReadOnly ListViewMemory As ListView
+
+    Public Sub New(ByVal menuId As Integer)
+        MyBase.New(menuId, FormID.FID_MEMORY, "Recorded data")
+        ListViewMemory = addListView(column("SN", 10, "No."), ColumnHeaderDate, ColumnHeaderTime, ColumnHeaderEID, ColumnHeaderVID, ColumnHeaderAlert, ColumnHeaderTagType,
+                                     ColumnHeaderJdWeight, ColumnHeaderJdBarcode, ColumnHeaderJdBarcodeType, ColumnHeaderJdTemperature)
+    End Sub
+End Class
