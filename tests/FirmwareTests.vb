@@ -1,0 +1,76 @@
+Public Class FirmwareTests
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
+    <Fact>
+    Public Sub UpdateFilesAreFoundPerTargetNewestFirst()
+        For Each f As String In Directory.GetFiles(myPath.Path_fwUpdates)
+            IO.File.Delete(f)
+        Next
+        For Each name As String In {"reader_v2.9.bin", "reader_v2.10.bin", "bluetooth_1.4.bin", "wlan_3.0.exe", "full.wav"}
+            IO.File.WriteAllText(Path.Combine(myPath.Path_fwUpdates, name), name)
+        Next
+        Dim reader = CUpdateFile.getUpdateFiles_reader
+        Assert.Equal({"v2.10", "v2.9"}, reader.Select(Function(u) u.VersionString))
+        Assert.Equal(".bin", reader(0).FileType)
+        Assert.Equal("v2.10   (reader_v2.10.bin)", reader(0).ToString)
+        Assert.Equal("3.0", CUpdateFile.getUpdateFiles_wlan.Single.VersionString)
+        Dim r, b, w As Integer
+        CUpdateFile.countUpdateFiles(r, b, w)
+        Assert.Equal({2, 1, 1}, {r, b, w})
+    End Sub
+
+    <Fact>
+    Public Sub DestinationFolderPerTarget()
+        Assert.Equal("/media/APR500_3456/update/", CUpdateFile.makeDestFilepath("/media/APR500_3456", CDleMachine.UpdateTargetConstants.READER))
+        Assert.Equal("/media/APR500_3456/update/bluetooth/", CUpdateFile.makeDestFilepath("/media/APR500_3456/", CDleMachine.UpdateTargetConstants.BLUETOOTH))
+        Assert.Equal("/media/APR500_3456/update/wlan/", CUpdateFile.makeDestFilepath("/media/APR500_3456", CDleMachine.UpdateTargetConstants.WLAN))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateStatusRisesTo100OnTheReader()
+        Using s As StandIn = (New StandIn).Connect()
+            myDleMachine.UpdateTarget = CDleMachine.UpdateTargetConstants.WLAN
+            Dim progress As Integer
+            Assert.NotEqual(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwUpdateStatus(progress))
+            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_startUsbMsdMode())
+            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_startFwUpdate("/update/wlan/wlan_3.0.bin"))
+            Dim polls As New List(Of Integer)
+            Do While progress < 100 AndAlso polls.Count < 10
+                Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwUpdateStatus(progress))
+                polls.Add(progress)
+            Loop
+            Assert.Equal({25, 50, 75, 100}, polls.ToArray)
+            Dim version As String = ""
+            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwVersion(version))
+            Assert.Equal("2.0", version)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExternalUpdateReturnsTheProgramsOutput()
+        Dim script As String = Path.Combine(myPath.Path_fwUpdates, "updater.sh")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo update success" & vbLf)
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        Assert.Equal("update success" & vbLf, startExternalUpdate(script))
+        Assert.NotEqual("", startExternalUpdate(Path.Combine(myPath.Path_fwUpdates, "missing.exe")))
+    End Sub
+
+    <Fact>
+    Public Sub BarcodeOptionsAreSentToTheReader()
+        Using s As StandIn = (New StandIn).Connect()
+            Using f As New FormBarcodeCustomConfig
+                f.Show()
+                Application.DoEvents()
+                Assert.False(f.CheckBoxBarcodeType.Checked)
+                f.CheckBoxBarcode.Checked = True
+                f.CheckBoxBarcodeType.Checked = True
+                f.ButtonOK.PerformClick()
+            End Using
+            Dim value As String = ""
+            myDleMachine.getParameter("JoinDataBarcodeOptions", value)
+            Assert.Equal("3", value)
+        End Using
+    End Sub
+End Class
