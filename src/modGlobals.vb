@@ -12,6 +12,26 @@ Public Module modGlobals
     Public myFormAlertList As FormAlertList
     Public myFormLinkList As FormLinkList
     Public myFormMemory As FormMemory
+    Public myFormStartPage As FormStartPage
+    Public myFormConnection As FormConnection
+    Public myFormAppSettings As FormAppSettings
+    Public myFormTaskdefs As FormTaskDefs
+
+    Public myStatusBar As CStatusBar
+    Public mySerialMonitor As New CSerialMonitor
+    Public myExportFile As New CExportFile
+    Public myAlertList As CAlertList
+    Public myLinkList As CLinkList
+    Public myTaskProject As New CTaskProject
+    Private m_progress As FormProgress
+
+    ''' <summary>The progress window, made when it is first shown.</summary>
+    Public ReadOnly Property myProgress As FormProgress
+        Get
+            If m_progress Is Nothing Then m_progress = New FormProgress
+            Return m_progress
+        End Get
+    End Property
 
     Public myImageList16 As ImageList
     Public myImageList48 As ImageList

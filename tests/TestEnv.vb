@@ -15,3 +15,15 @@ Public Module TestEnv
         If dataRoot Is Nothing Then Throw New InvalidOperationException
     End Sub
 End Module
+
+Public Module Ui
+    ''' <summary>Clicks a control as the mouse does, also one without PerformClick.</summary>
+    Public Sub click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Calls a private member of the program, as the event it handles would.</summary>
+    Public Function callPrivate(ByVal target As Object, ByVal name As String, ParamArray args As Object()) As Object
+        Return target.GetType.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, args.Select(Function(a) a.GetType).ToArray, Nothing).Invoke(target, args)
+    End Function
+End Module
