@@ -107,6 +107,14 @@ Public Class CParameter
         Return "6." & m_number & "." & (position + 1)
     End Function
 
+    ''' <summary>The first choice, 0 for a number without choices, "" for free text.</summary>
+    Public ReadOnly Property DefaultValue As String
+        Get
+            If m_choices IsNot Nothing Then Return CStr(m_choices(0))
+            Return If(m_isNum, "0", "")
+        End Get
+    End Property
+
     Public ReadOnly Property Choices As Integer()
         Get
             Return m_choices

@@ -141,11 +141,11 @@ Public Class CReaderSettings
         Next
     End Sub
 
-    ''' <summary>Empties every value; until the reader is read, every parameter counts as present.</summary>
+    ''' <summary>Sets every value to its default; until the reader is read, every parameter counts as present.</summary>
     Public Sub initSettings()
         For Each p As CParameter In m_items
-            p.Value = ""
-            p.ReaderValue = ""
+            p.Value = p.DefaultValue
+            p.ReaderValue = p.DefaultValue
             p.ReaderHas = True
         Next
         loadShowInSettings()

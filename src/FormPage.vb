@@ -8,6 +8,7 @@ Public Class FormPage
 
     Protected ReadOnly m_id As Integer
     Private WithEvents broadcaster As CBroadCaster = myBroadCaster
+    Private m_activated As Boolean
     Friend ReadOnly LabelTitle As New Label With {.Dock = DockStyle.Top, .Height = 40, .Font = New Font(SystemFonts.DefaultFont.FontFamily, 14), .Tag = 1}
 
     Public Sub New(ByVal menuId As Integer, ByVal formId As FormID, ByVal title As String)
@@ -22,10 +23,18 @@ Public Class FormPage
     End Sub
 
     Protected Overridable Sub handleBroadcast(ByVal messageId As CBroadCaster.BroadcastMessageId, ByVal iParameter As Integer)
-        If messageId = CBroadCaster.BroadcastMessageId.CMD_ACTIVATE AndAlso iParameter = m_id Then Activate()
+        If messageId = CBroadCaster.BroadcastMessageId.CMD_ACTIVATE AndAlso iParameter = m_id Then
+            ' Mono brings an MDI child to the front only with its z-order, and raises Activated
+            ' for it only sometimes: the page then announces itself.
+            m_activated = False
+            BringToFront()
+            Activate()
+            If Not m_activated Then OnActivated(EventArgs.Empty)
+        End If
     End Sub
 
     Protected Overrides Sub OnActivated(ByVal e As EventArgs)
+        m_activated = True
         MyBase.OnActivated(e)
         myBroadCaster.sendBroadCast(CBroadCaster.BroadcastMessageId.MSG_FORM_ACTIVATED, m_id)
     End Sub

@@ -108,6 +108,7 @@ Public Class FormConnection
     End Sub
 
     Public Sub StartTimer()
+        show_connection_status()
         m_timer.Start()
     End Sub
 

@@ -142,6 +142,19 @@ Partial Public Class FormReaderSettings
         addControlHandler(uc)
     End Sub
 
+    ''' <summary>
+    ''' Hands a parameter control's info text to handle_ShowInfo and, while the translation tool is
+    ''' active, reports its caption key under the mouse.
+    ''' </summary>
+    Private Sub addControlHandler(ByVal control As Control)
+        If TypeOf control Is ucParComboBox2 Then
+            AddHandler CType(control, ucParComboBox2).ShowInfo, AddressOf handle_ShowInfo
+        End If
+        If translationToolActive Then
+            addTranslationMouseHandlers(control)
+        End If
+    End Sub
+
     Private Sub initPanel(ByVal p As Panel)
 
         p.Dock = DockStyle.Fill

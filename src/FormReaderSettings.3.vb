@@ -215,19 +215,19 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
     Private Sub selectTabPageReaderSettings(ByVal tPage As TabPage)
         CGuiHelper.selectTabPageInTabControl(tPage)
     End Sub
-    Private Sub ListBoxReaderSettings_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBoxReaderSettings_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.GotFocus
         ListBoxReaderSettings.ForeColor = SystemColors.WindowText
     End Sub
-    Private Sub ListBoxReaderSettings_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBoxReaderSettings_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.LostFocus
         ListBoxReaderSettings.ForeColor = CType(foreColor_listBoxInactive, Color)
     End Sub
-    Private Sub ListBoxReaderSettings_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBoxReaderSettings_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.MouseLeave
         ListBoxMouseLeave(ListBoxReaderSettings)
     End Sub
-    Private Sub ListBoxReaderSettings_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBoxReaderSettings_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBoxReaderSettings.MouseMove
         ListBoxMouseMove(ListBoxReaderSettings, e)
     End Sub
-    Private Sub ListBoxReaderSettings_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBoxReaderSettings_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.SelectedIndexChanged
         If TypeOf ListBoxReaderSettings.SelectedItem Is TabPage Then
             Cursor.Current = Cursors.WaitCursor
             selectTabPageReaderSettings(CType(ListBoxReaderSettings.SelectedItem, TabPage))
@@ -261,7 +261,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         End If
 
     End Sub
-    Private Sub ButtonSnycReaderClock_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSnycReaderClock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSnycReaderClock.Click
         SnycReaderClock()
     End Sub
     ''' <summary>
@@ -490,20 +490,20 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
     End Function
 
-    Private Sub LabelTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelTitle.Click
         CXMenu.ShowAtMousePos(CType(m_id, MenuID), Me)
     End Sub
-    Private Sub LabelTitle_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelTitle_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelTitle.MouseEnter
         ' The sender is a ToolStripLabel, which has no Cursor of its own, so the cursor is set on
         ' its owning ToolStrip.
         CType(sender, ToolStripLabel).Owner.Cursor = Cursors.Hand
     End Sub
-    Private Sub LabelTitle_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelTitle_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelTitle.MouseLeave
         CType(sender, ToolStripLabel).Owner.Cursor = Cursors.Default
     End Sub
-    Private Sub ButtonGetConfigQuickMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonGetConfigQuickMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetConfigQuickMenu.Click
     End Sub
-    Private Sub ButtonSetConfigQuickMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSetConfigQuickMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetConfigQuickMenu.Click
 
         QuickMenu_upload()
 
@@ -535,13 +535,13 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
 
     End Sub
-    Private Sub ButtonDownload_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonDownload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonDownload.Click
         readSettingsFromReader()
     End Sub
-    Private Sub MenuItemLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemLoad.Click
         ReaderSettingsLoad()
     End Sub
-    Private Sub MenuItemSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemSave.Click
         ReaderSettingsSave()
     End Sub
     Private Sub ReaderSettingsLoad()
@@ -602,7 +602,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
                     myReaderSettings.saveToFile(.FileName)
                 Catch ex As Exception
-                    MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                    MsgBox(ex.Message, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
                 End Try
             End If
         End With

@@ -106,7 +106,7 @@ Partial Public Class FormReaderSettings
         End If
     End Sub
 
-    Private Sub ButtonGetPrinterFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonGetPrinterFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetPrinterFormat.Click
         _download_printerFormatFlags()
         printerShowExampleLine()
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class FormReaderSettings
         transmission_start_stop_readersettings(False)
     End Sub
 
-    Private Sub ButtonSetPrinterFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSetPrinterFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetPrinterFormat.Click
         _upload_printerFormatFlags()
     End Sub
 
@@ -381,11 +381,11 @@ Partial Public Class FormReaderSettings
         End If
     End Sub
 
-    Private Sub ButtonSetPrinterHeaders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSetPrinterHeaders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetPrinterHeaders.Click
         _upload_printerHeaders()
     End Sub
 
-    Private Sub ButtonGetPrinterHeaders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonGetPrinterHeaders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetPrinterHeaders.Click
         _download_printerHeaders()
     End Sub
 
@@ -485,7 +485,7 @@ Partial Public Class FormReaderSettings
         TextBoxPrinterFooter2.Text = ""
     End Sub
 
-    Private Sub ButtonPrinterHeadersClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonPrinterHeadersClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrinterHeadersClearFields.Click
         _clear_headers()
     End Sub
 
@@ -493,7 +493,7 @@ Partial Public Class FormReaderSettings
     ''' WLAN availability is re-evaluated from the MAC address immediately before the changed
     ''' settings are uploaded.
     ''' </summary>
-    Private Sub ButtonUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpload.Click
         myReaderSettings.setAllCategoryParametersAvailable(CCategory.RCAT.Wlan, is_wlan_available())
         uploadChangedSettingsToReader()
     End Sub
@@ -502,11 +502,11 @@ Partial Public Class FormReaderSettings
     ''' Selecting all on focus lets a typed character replace the current one instead of being added
     ''' to it.
     ''' </summary>
-    Private Sub TextBoxPrinterFormat_startCharacter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxPrinterFormat_startCharacter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxPrinterFormat_startCharacter.GotFocus
         TextBoxPrinterFormat_startCharacter.SelectAll()
     End Sub
 
-    Private Sub TextBoxPrinterFormat_separatorCharacter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxPrinterFormat_separatorCharacter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxPrinterFormat_separatorCharacter.GotFocus
         TextBoxPrinterFormat_separatorCharacter.SelectAll()
     End Sub
 
@@ -1011,7 +1011,7 @@ Partial Public Class FormReaderSettings
     ''' <summary>
     ''' Available only while the translation tool is active.
     ''' </summary>
-    Private Sub ButtonShowAllSettingsInTranslationMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonShowAllSettingsInTranslationMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonShowAllSettingsInTranslationMode.Click
         If translationToolActive Then
             dummyTest()
         End If

@@ -427,95 +427,95 @@ Partial Public Class FormReaderSettings
         showOutputFormatSettings()
     End Sub
 
-    Private Sub rbCustomFormatICodeFormatted_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatICodeFormatted_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatICodeFormatted.CheckedChanged
         enableCustomFormatControls(rbCustomFormatICodeFormatted.Checked)
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatICodeUnformatted_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatICodeUnformatted_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatICodeUnformatted.CheckedChanged
         ' Both radio handlers pass the formatted state, so the result is the same whichever of the
         ' pair raised the event.
         enableCustomFormatControls(rbCustomFormatICodeFormatted.Checked)
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatCommandPrompt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatCommandPrompt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatCommandPrompt.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub ComboBoxCustomFormatInitialCharacter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxCustomFormatInitialCharacter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCustomFormatInitialCharacter.SelectedIndexChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatTagTypeNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatTagTypeNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatTagTypeNone.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatTagTypeAllflex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatTagTypeAllflex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatTagTypeAllflex.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatTagTypeTiris_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatTagTypeTiris_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatTagTypeTiris.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatAnimalFlag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatAnimalFlag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatAnimalFlag.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatReservedField_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatReservedField_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatReservedField.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatRetaggingCounter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatRetaggingCounter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatRetaggingCounter.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatUserCode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatUserCode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatUserCode.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatDataBlockFlag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatDataBlockFlag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatDataBlockFlag.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatCountryCodeNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatCountryCodeNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatCountryCodeNone.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatCountryCodeNumeric_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatCountryCodeNumeric_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatCountryCodeNumeric.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatCountryCodeAlfaNumeric_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatCountryCodeAlfaNumeric_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatCountryCodeAlfaNumeric.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatDate.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatTime.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatNumberFormatDecimal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatNumberFormatDecimal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatNumberFormatDecimal.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub rbCustomFormatNumberFormatHex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbCustomFormatNumberFormatHex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomFormatNumberFormatHex.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub CheckBoxCustomFormatLeadingZeros_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxCustomFormatLeadingZeros_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCustomFormatLeadingZeros.CheckedChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub ComboBoxCustomFormatFieldDelimiter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxCustomFormatFieldDelimiter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCustomFormatFieldDelimiter.SelectedIndexChanged
         showOutputFormatExampleString()
     End Sub
 
-    Private Sub TabControlReaderSettings_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControlReaderSettings_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlReaderSettings.SelectedIndexChanged
         If TabControlReaderSettings.SelectedTab Is TabPageReaderSettingsPrinterFormat Then
             printerShowExampleLine()
         End If
@@ -530,7 +530,7 @@ Partial Public Class FormReaderSettings
         End With
     End Sub
 
-    Private Sub ButtonFirmwareUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonFirmwareUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFirmwareUpdate.Click
 
         ' Holding Shift opens showMyDevice instead of the update menu.
         If My.Computer.Keyboard.ShiftKeyDown Then
@@ -571,15 +571,15 @@ Partial Public Class FormReaderSettings
         End If
     End Sub
 
-    Private Sub menuItemUpdateReader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuItemUpdateReader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemUpdateReader.Click
         updateFirmware_reader()
     End Sub
 
-    Private Sub menuItemUpdateBluetooth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuItemUpdateBluetooth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemUpdateBluetooth.Click
         updateFirmware_bluetooth()
     End Sub
 
-    Private Sub menuItemUpdateWlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuItemUpdateWlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemUpdateWlan.Click
         updateFirmware_wlan()
     End Sub
 
@@ -588,7 +588,7 @@ Partial Public Class FormReaderSettings
         f.ShowDialog()
     End Sub
 
-    Private Sub LabelBarcodeCustomConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelBarcodeCustomConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelBarcodeCustomConfig.Click
 
         ' This dialog opens only when Ctrl and Shift are both held. A plain click does nothing.
         If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then

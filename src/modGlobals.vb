@@ -9,6 +9,9 @@ Public Module modGlobals
     Public myPath As New CPath
     Public myLogFile As New CLogFile
 
+    Public myForm1 As Form1
+    Public myFormReaderSettings As FormReaderSettings
+    Public myFormFirmwareUpdate As FormFirmwareUpdate
     Public myFormAlertList As FormAlertList
     Public myFormLinkList As FormLinkList
     Public myFormMemory As FormMemory

@@ -27,8 +27,13 @@ Public Module modTranslation
         Return formTag & "." & CStr(tag)
     End Function
 
+    ''' <summary>The child controls, less the windows inside an MDI area, whose captions are their own.</summary>
+    Private Function ownControls(ByVal container As Control) As IEnumerable(Of Control)
+        Return container.Controls.Cast(Of Control).Where(Function(c) Not TypeOf c Is MdiClient)
+    End Function
+
     Public Sub registerCaptions_form(ByVal container As Control, ByVal toolTip As ToolTip, ByVal formTag As String)
-        For Each c As Control In container.Controls
+        For Each c As Control In ownControls(container)
             Dim key As String = captionKey(formTag, c.Tag)
             If key IsNot Nothing Then
                 captionTable(key) = c.Text
@@ -65,7 +70,7 @@ Public Module modTranslation
     End Sub
 
     Private Sub setCaptions_controls(ByVal container As Control, ByVal toolTip As ToolTip, ByVal formTag As String)
-        For Each c As Control In container.Controls
+        For Each c As Control In ownControls(container)
             Dim key As String = captionKey(formTag, c.Tag)
             If key IsNot Nothing Then
                 If captionTable.ContainsKey(key) Then c.Text = captionTable(key)
@@ -107,6 +112,24 @@ Public Module modTranslation
             If captionTable.ContainsKey(node.Name) Then node.Text = captionTable(node.Name)
             tv_updateNodes(node.Nodes)
         Next
+    End Sub
+
+    ''' <summary>Registers the captions of the main window, every page and every dialog.</summary>
+    Public Sub registerAllCaptions()
+        myForm1.registerCaptions()
+        For Each page As FormPage In New FormPage() {myFormStartPage, myFormMemory, myFormLinkList, myFormAlertList, myFormTaskdefs, myFormConnection, myFormAppSettings}
+            page.registerCaptions()
+        Next
+        myFormReaderSettings.registerCaptions()
+        Using f As New FormOptions
+            f.registerCaptions()
+        End Using
+        Using f As New FormFirmwareUpdate
+            f.registerCaptions()
+        End Using
+        Using f As New FormBarcodeCustomConfig
+            f.registerCaptions()
+        End Using
     End Sub
 
 #Region "Language files"

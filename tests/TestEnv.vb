@@ -27,3 +27,14 @@ Public Module Ui
         Return target.GetType.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, args.Select(Function(a) a.GetType).ToArray, Nothing).Invoke(target, args)
     End Function
 End Module
+
+Public Module Waiting
+    ''' <summary>Lets the windows work for the given time.</summary>
+    Public Sub pump(ByVal milliseconds As Integer)
+        Dim t As Long = Environment.TickCount + milliseconds
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Environment.TickCount < t
+    End Sub
+End Module
