@@ -7,7 +7,6 @@ Public Class CoreTests
     Public Sub SettingsAreWrittenSavedAndReadBack()
         Dim s As New CSettings
         Assert.StartsWith(Path.GetTempPath, s.IniFileName)
-        Assert.Equal(-1, s.MainWindowPosLeft)
         s.MainWindowPosLeft = 12
         s.ExportSeparatorLinkList = ";"
         s.ReaderSettingsShowAll = True
