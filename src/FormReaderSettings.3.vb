@@ -561,7 +561,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
             .Title = _SID(SID.DIALOG_TITLE_load_readers_settings)
             .InitialDirectory = myPath.Path_configuration
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                myPath.Path_configuration = .FileName
+                myPath.Path_configuration = IO.Path.GetDirectoryName(.FileName)
 
                 ' Loading only fills the parameters and controls. Nothing is sent to the reader
                 ' until an upload.

@@ -7,7 +7,7 @@ Public Module Dialogs
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
-                                       seen.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                       seen.Add(String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                                        t.Stop()
                                        f.DialogResult = answer
                                    End If
@@ -15,4 +15,31 @@ Public Module Dialogs
                            End Sub
         t.Start()
     End Sub
+End Module
+
+Public Module ModalWindows
+    ''' <summary>Runs the action on the next modal window of the type, as a user working in it would.</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                   If f Is Nothing Then Return
+                                   timer.Stop()
+                                   action(f)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Types the file name into the next file dialog and confirms it.</summary>
+    Public Sub AnswerFileDialog(ByVal fileName As String)
+        WhenShown(Of Form)(Sub(f)
+                               Dim all = allControls(f)
+                               all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                               all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                           End Sub)
+    End Sub
+
+    Public Function allControls(ByVal c As Control) As List(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(allControls(x))).ToList
+    End Function
 End Module

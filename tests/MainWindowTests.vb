@@ -13,7 +13,11 @@ Public Class MainWindowTests
 
     ''' <summary>Closes the window; its windows stop listening and are let go, as at the program's end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        main.Close()
+        endProgram(main)
+    End Sub
+
+    Private Shared Sub endProgram(ByVal main As Form1)
+        If Not main.IsDisposed Then main.Close()
         pump(200)
         main.Dispose()
         myConnection.Disconnect()
@@ -145,5 +149,79 @@ Public Class MainWindowTests
                 Assert.False(.GroupBoxCustomFormatTagType.Enabled)
             End With
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndLoadASettingsFile()
+        Using s As StandIn = connectAndOpenReaderSettings()
+            Dim file As String = Path.Combine(myPath.Path_configuration, "saved.alSettings")
+            parameterControl("AudioVolume").ComboBox1.SelectedValue = 3
+            AnswerFileDialog(file)
+            myFormReaderSettings.MenuItemSave.PerformClick()
+            Assert.Contains("AudioVolume=3", IO.File.ReadAllLines(file))
+            parameterControl("AudioVolume").ComboBox1.SelectedValue = 1
+            AnswerFileDialog(file)
+            myFormReaderSettings.MenuItemLoad.PerformClick()
+            Assert.Equal(3, parameterControl("AudioVolume").ItemData)
+            Assert.Equal(Path.GetDirectoryName(file), myPath.Path_configuration)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingStoresTheBoundsTheNextStartRestores()
+        main.SetBounds(40, 30, 900, 650)
+        pump(100)
+        endProgram(main)
+        Dim again As Form1 = Selverix.My.MyProject.Forms.Form1
+        Assert.NotSame(main, again)
+        again.Show()
+        pump(300)
+        Assert.Equal(New Rectangle(40, 30, 900, 650), again.Bounds)
+        endProgram(again)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedLanguageFileLandsInTheLanguageFolder()
+        Dim dropped As String = Path.Combine(Path.GetTempPath, "dropped.lng")
+        IO.File.WriteAllLines(dropped, {lng_file_header, "1.11=Daten"})
+        IO.File.Delete(Path.Combine(myPath.Path_language, "dropped.lng"))
+        Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Form).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {e})
+        Assert.True(IO.File.Exists(Path.Combine(myPath.Path_language, "dropped.lng")))
+        Assert.Contains("dropped.lng", myFormAppSettings.ComboBoxLanguage.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub ProgramSettingsOpenTheOptionsAtTheirPage()
+        click(main.CheckBoxAppSettings)
+        Dim shown As String = Nothing
+        WhenShown(Of FormOptions)(Sub(f)
+                                      shown = f.TreeView1.SelectedNode?.Name
+                                      f.ButtonCancel.PerformClick()
+                                  End Sub)
+        allControls(myFormAppSettings).OfType(Of Button).First(Function(b) CStr(b.Tag) = "11").PerformClick()
+        Assert.Equal("16.114.0", shown)
+    End Sub
+
+    <Fact>
+    Public Sub ReaderFirmwareUpdateRunsItsUpdateProgram()
+        Dim updater As String = Path.Combine(myPath.Path_fwUpdates, "reader_v3.0.exe")
+        IO.File.WriteAllText(updater, "#!/bin/sh" & vbLf & "echo reader update success" & vbLf)
+        Process.Start("chmod", "+x " & updater).WaitForExit()
+        Using s As StandIn = connectAndOpenReaderSettings()
+            Assert.True(myFormReaderSettings.ButtonFirmwareUpdate.Visible)
+            Dim versions As String = Nothing
+            WhenShown(Of FormFirmwareUpdate)(Sub(f)
+                                                 versions = f.LabelVersionReader.Text & " / " & f.LabelVersionUpdate.Text
+                                                 f.ButtonNext.PerformClick()
+                                                 Dialogs.AnswerNext(DialogResult.OK)
+                                                 f.ButtonStart.PerformClick()
+                                             End Sub)
+            myFormReaderSettings.menuItemUpdateReader.PerformClick()
+            Assert.Equal("2.10 (older) / 3.0 (newer)", versions)
+            Assert.Contains("reader update success", Dialogs.seen.Last)
+            Assert.True(main.Visible)
+        End Using
+        IO.File.Delete(updater)
     End Sub
 End Class
