@@ -15,9 +15,6 @@ Public Module modConnection
     ''' <summary>The moment the last connection request was made or renewed.</summary>
     Public lastConnectionRequest As Date = Date.MinValue
 
-    ''' <summary>The reader's switch-off time, as last read.</summary>
-    Public readerSwitchOffTime As String = ""
-
     Public ReadOnly Property MyConnectionSettings As Connection.CConnectionSettings
         Get
             Return myConnection.ConnectionSettings
@@ -60,8 +57,10 @@ Public Module modConnection
         lastConnectionRequest = Now
     End Sub
 
+    ''' <summary>Reads the reader's switch-off time anew, which written settings can change.</summary>
     Public Function get_reader_switch_off_time() As String
-        myDleMachine.getParameter("SwitchOffTime", readerSwitchOffTime)
-        Return readerSwitchOffTime
+        Dim p As CParameter = myReaderSettings.FindParameterFromKey("SwitchOffTime")
+        p.requestParameterFromReader()
+        Return p.Value
     End Function
 End Module

@@ -224,4 +224,33 @@ Public Class MainWindowTests
         End Using
         IO.File.Delete(updater)
     End Sub
+
+    <Fact>
+    Public Sub SerialMonitorShowsTheLinksTraffic()
+        main.menuItemSerialMonitor.PerformClick()
+        Assert.True(main.menuItemSerialMonitor.Checked)
+        Using s As StandIn = connectAndOpenReaderSettings()
+            Assert.Contains("> VER", mySerialMonitor.Lines)
+            Assert.Contains(mySerialMonitor.Lines, Function(l) l.StartsWith("< OK model=APR500"))
+        End Using
+        main.menuItemSerialMonitor.PerformClick()
+        Assert.False(mySerialMonitor.isOpen)
+    End Sub
+
+    <Fact>
+    Public Sub StartFindsANewerProgramVersion()
+        endProgram(main)
+        Dim folder As String = Path.Combine(Path.GetTempPath, "selverix-start-update-" & Process.GetCurrentProcess.Id)
+        Directory.CreateDirectory(folder)
+        IO.File.WriteAllLines(Path.Combine(folder, "version.txt"), {"version=99.0", "setup=setup.sh"})
+        mySettings.write_str("Update", "versionURL", New Uri(Path.Combine(folder, "version.txt")).AbsoluteUri)
+        mySettings.write_str("Update", "LastCheck", "")
+        mySettings.ProgramUpdateInterval = CConstants.ProgramUpdateInterval.Daily
+        Dim again As Form1 = Selverix.My.MyProject.Forms.Form1
+        again.Show()
+        pump(3000)
+        Assert.True(again.StatusButtonUpdateAvailable.Visible)
+        Assert.False(mySettings.isProgramUpdateCheckRequired)
+        endProgram(again)
+    End Sub
 End Class
