@@ -121,7 +121,7 @@ Public Class CDleMachine
     End Function
 
     ''' <summary>Reader commands report success as Success_minus_1.</summary>
-    Private Shared Function toErrcode(ByVal result As enumCommandResult) As Integer
+    Friend Shared Function toErrcode(ByVal result As enumCommandResult) As Integer
         Select Case result
             Case enumCommandResult.RESULT_OK : Return ERRCODES.Success_minus_1
             Case enumCommandResult.RESULT_TIMEOUT : Return ERRCODES.err_timeout

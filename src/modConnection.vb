@@ -27,12 +27,8 @@ Public Module modConnection
 
     ''' <summary>Sets the reader's clock to the PC's; 0 on success, a negative code on failure.</summary>
     Public Function cmd_set_apr_clock() As Integer
-        Select Case sendCommand("CLOCK " & Now.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
-            Case enumCommandResult.RESULT_OK : Return ERRCODES.OK
-            Case enumCommandResult.RESULT_TIMEOUT : Return ERRCODES.err_timeout
-            Case enumCommandResult.RESULT_ERROR : Return ERRCODES.err_commandFailed
-            Case Else : Return ERRCODES.err_notConnected
-        End Select
+        Dim errcode As Integer = CDleMachine.toErrcode(sendCommand("CLOCK " & Now.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)))
+        Return If(errcode = ERRCODES.Success_minus_1, ERRCODES.OK, errcode)
     End Function
 
     Public Sub scanComPorts()

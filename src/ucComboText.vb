@@ -8,8 +8,6 @@ Public Class ucComboText
     Friend WithEvents LabelCaption As New Label
     Friend WithEvents ComboBox1 As New ComboBox
     Friend WithEvents TextBox1 As New TextBox
-    Private m_key As String
-    Private m_parameter As CParameter
     Private m_highLight As Boolean
 
     Public Sub New()
@@ -22,22 +20,7 @@ Public Class ucComboText
     End Sub
 
     Public Property Key As String Implements IParameterControl.Key
-        Get
-            Return m_key
-        End Get
-        Set(ByVal value As String)
-            m_key = value
-        End Set
-    End Property
-
     Public Property Parameter As CParameter Implements IParameterControl.Parameter
-        Get
-            Return m_parameter
-        End Get
-        Set(ByVal value As CParameter)
-            m_parameter = value
-        End Set
-    End Property
 
     Public Property Caption As String
         Get
@@ -82,7 +65,7 @@ Public Class ucComboText
     End Property
 
     Public Sub updateControlValue()
-        Dim q As CParQMenu = TryCast(m_parameter, CParQMenu)
+        Dim q As CParQMenu = TryCast(Parameter, CParQMenu)
         If q Is Nothing Then Return
         itemData = q.MenuId
         itemText = q.MenuCaption
@@ -90,7 +73,7 @@ Public Class ucComboText
     End Sub
 
     Public Sub updateParameterValue()
-        Dim q As CParQMenu = TryCast(m_parameter, CParQMenu)
+        Dim q As CParQMenu = TryCast(Parameter, CParQMenu)
         If q Is Nothing Then Return
         q.Value = itemData & "," & itemText
     End Sub

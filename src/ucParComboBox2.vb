@@ -9,8 +9,6 @@ Public Class ucParComboBox2
 
     Friend WithEvents GroupBox1 As New GroupBox
     Friend WithEvents ComboBox1 As New ComboBox
-    Private m_key As String
-    Private m_parameter As CParameter
     Private m_isNum As Boolean = True
     Private m_highLight As Boolean
 
@@ -19,7 +17,7 @@ Public Class ucParComboBox2
     Public Event ShowInfo(ByVal sender As ucParComboBox2, ByVal show As Boolean)
 
     Public Sub New(ByVal key As String, ByVal captionKey As String)
-        m_key = key
+        Me.Key = key
         Size = New Size(260, 52)
         ComboBox1.SetBounds(8, 20, 244, 24)
         ComboBox1.Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top
@@ -31,22 +29,7 @@ Public Class ucParComboBox2
     End Sub
 
     Public Property Key As String Implements IParameterControl.Key
-        Get
-            Return m_key
-        End Get
-        Set(ByVal value As String)
-            m_key = value
-        End Set
-    End Property
-
     Public Property Parameter As CParameter Implements IParameterControl.Parameter
-        Get
-            Return m_parameter
-        End Get
-        Set(ByVal value As CParameter)
-            m_parameter = value
-        End Set
-    End Property
 
     ''' <summary>The caption, shown on the group box.</summary>
     Public Overrides Property Text As String
@@ -99,8 +82,8 @@ Public Class ucParComboBox2
     ''' <summary>The parameter's key, the reader's value and the value shown.</summary>
     Public ReadOnly Property InfoText As String
         Get
-            If m_parameter Is Nothing Then Return m_key
-            Return String.Format("{0}: {1} ({2})", m_key, controlValue(), m_parameter.ReaderValue)
+            If Parameter Is Nothing Then Return Key
+            Return String.Format("{0}: {1} ({2})", Key, controlValue(), Parameter.ReaderValue)
         End Get
     End Property
 
@@ -110,25 +93,25 @@ Public Class ucParComboBox2
     End Function
 
     Public Sub updateControlValue()
-        If m_parameter Is Nothing Then Return
+        If Parameter Is Nothing Then Return
         If m_isNum Then
             Dim value As Integer
-            If Integer.TryParse(m_parameter.Value, value) Then ComboBox1.SelectedValue = value Else ComboBox1.SelectedIndex = -1
+            If Integer.TryParse(Parameter.Value, value) Then ComboBox1.SelectedValue = value Else ComboBox1.SelectedIndex = -1
         Else
-            ComboBox1.Text = m_parameter.Value
+            ComboBox1.Text = Parameter.Value
         End If
         UpdateHighLight()
     End Sub
 
     ''' <summary>Copies the shown value into the parameter; with no choice made it keeps its value.</summary>
     Public Sub updateParameterValue()
-        If m_parameter Is Nothing Then Return
-        If Not m_isNum OrElse ComboBox1.SelectedValue IsNot Nothing Then m_parameter.Value = controlValue()
+        If Parameter Is Nothing Then Return
+        If Not m_isNum OrElse ComboBox1.SelectedValue IsNot Nothing Then Parameter.Value = controlValue()
     End Sub
 
     Public Sub UpdateHighLight()
-        If m_parameter Is Nothing Then Return
-        HighLight = controlValue() <> m_parameter.ReaderValue
+        If Parameter Is Nothing Then Return
+        HighLight = controlValue() <> Parameter.ReaderValue
     End Sub
 
     Public Sub UpdateDataSource(ByVal items As List(Of ListItem))
