@@ -112,6 +112,11 @@ Public Class FormConnection
         m_timer.Start()
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        m_timer.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub m_timer_Tick(sender As Object, e As EventArgs) Handles m_timer.Tick
         If myConnection.Connected OrElse Not rememberedLink OrElse autoConnectSuspended Then Return
         If (Now - lastConnectionRequest).TotalSeconds < RECONNECT_SECONDS Then Return

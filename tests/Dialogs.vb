@@ -19,10 +19,10 @@ End Module
 
 Public Module ModalWindows
     ''' <summary>Runs the action on the next modal window of the type, as a user working in it would.</summary>
-    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T), Optional ByVal typeName As String = Nothing)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso (typeName Is Nothing OrElse x.GetType.Name = typeName))
                                    If f Is Nothing Then Return
                                    timer.Stop()
                                    action(f)
@@ -36,7 +36,7 @@ Public Module ModalWindows
                                Dim all = allControls(f)
                                all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                                all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                           End Sub)
+                           End Sub, "DialogForm")
     End Sub
 
     Public Function allControls(ByVal c As Control) As List(Of Control)

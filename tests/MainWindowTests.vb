@@ -154,7 +154,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SaveAndLoadASettingsFile()
         Using s As StandIn = connectAndOpenReaderSettings()
-            Dim file As String = Path.Combine(myPath.Path_configuration, "saved.alSettings")
+            Dim file As String = Path.Combine(myPath.Path_configuration, Guid.NewGuid.ToString("N") & ".alSettings")
             parameterControl("AudioVolume").ComboBox1.SelectedValue = 3
             AnswerFileDialog(file)
             myFormReaderSettings.MenuItemSave.PerformClick()
@@ -222,6 +222,7 @@ Public Class MainWindowTests
             Assert.Contains("reader update success", Dialogs.seen.Last)
             Assert.True(main.Visible)
         End Using
+        IO.File.WriteAllText("/tmp/forms.txt", String.Join(vbLf, Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.FullName & " modal=" & f.Modal & " visible=" & f.Visible & " disposed=" & f.IsDisposed)))
         IO.File.Delete(updater)
     End Sub
 

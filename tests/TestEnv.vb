@@ -8,6 +8,10 @@ Public Module TestEnv
         Dim root As String = Path.Combine(Path.GetTempPath, "selverix-tests-" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(root)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", root)
+        ' The program's update check reads a version file of this machine, and only where a test asks.
+        IO.File.WriteAllLines(Path.Combine(root, "version.txt"), {"version=1.0.0", "setup=setup.sh"})
+        mySettings.write_str("Update", "versionURL", New Uri(Path.Combine(root, "version.txt")).AbsoluteUri)
+        mySettings.ProgramUpdateInterval = CConstants.ProgramUpdateInterval.Never
         Return root
     End Function
 
