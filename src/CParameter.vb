@@ -103,7 +103,7 @@ Public Class CParameter
         End Get
     End Property
 
-    Public Function choiceCaptionKey(ByVal position As Integer) As String
+    Private Function choiceCaptionKey(ByVal position As Integer) As String
         Return "6." & m_number & "." & (position + 1)
     End Function
 
@@ -112,12 +112,6 @@ Public Class CParameter
         Get
             If m_choices IsNot Nothing Then Return CStr(m_choices(0))
             Return If(m_isNum, "0", "")
-        End Get
-    End Property
-
-    Public ReadOnly Property Choices As Integer()
-        Get
-            Return m_choices
         End Get
     End Property
 

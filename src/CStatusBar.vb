@@ -34,12 +34,6 @@ Public Class CStatusBar
         m_versionToolTip.Text = version
     End Sub
 
-    Public ReadOnly Property PortText As String
-        Get
-            Return item("StatusLabelPort").Text
-        End Get
-    End Property
-
     Public Property ProgressbarVisible As Boolean
         Get
             Return item("ProgressBar1").Visible

@@ -3,17 +3,10 @@ Public Module Dialogs
     Public ReadOnly seen As New List(Of String)
 
     Public Sub AnswerNext(ByVal answer As DialogResult)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
-                                       seen.Add(String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-                                       t.Stop()
-                                       f.DialogResult = answer
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
+        WhenShown(Of Form)(Sub(f)
+                               seen.Add(String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                               f.DialogResult = answer
+                           End Sub, "MessageBoxForm")
     End Sub
 End Module
 
