@@ -9,7 +9,16 @@ Public Class CReaderSettings
     Private ReadOnly m_categories As New List(Of CCategory)
     Private ReadOnly m_english As New Dictionary(Of String, String)
 
-    Public Property ShowAllParametersInSettings As Boolean = mySettings.ReaderSettingsShowAll
+    ''' <summary>The options dialog's "show all settings" itself, not a copy of it.</summary>
+    Public Property ShowAllParametersInSettings As Boolean
+        Get
+            Return mySettings.ReaderSettingsShowAll
+        End Get
+        Set(ByVal value As Boolean)
+            mySettings.ReaderSettingsShowAll = value
+        End Set
+    End Property
+
     Public Property BluetoothVersion As String = ""
     Public Property BluetoothAddress As String = ""
     Public Property WlanVersion As String = ""
@@ -89,7 +98,7 @@ Public Class CReaderSettings
         c = CCategory.RCAT.JoinData
         add("JoinDataBarcodeOptions", c, 210, "Barcode", "0=Off|1=Barcode|2=Barcode type|3=Barcode and type")
         For i As Integer = 0 To 10
-            Dim p As New CParQMenu("QMenu" & i, 220 + i, parseChoices(i, QMENU_FUNCTIONS))
+            Dim p As New CParQMenu("QMenu" & i, 220 + i, parseChoices(220 + i, QMENU_FUNCTIONS))
             m_english(p.captionKey) = "Quick menu " & (i + 1)
             m_items.Add(p)
         Next
@@ -262,10 +271,22 @@ Public Class CReaderSettings
         File.WriteAllLines(fileName, lines)
     End Sub
 
-    ''' <summary>Takes the values of the keys it knows; nothing reaches the reader until an upload.</summary>
+    ''' <summary>
+    ''' Takes the values of the keys it knows; nothing reaches the reader until an upload. A file it
+    ''' cannot read, or of another kind, is shown as an error and changes no value.
+    ''' </summary>
     Public Sub loadFromFile(ByVal fileName As String)
-        Dim lines As String() = File.ReadAllLines(fileName)
-        If lines.Length = 0 OrElse lines(0) <> fileHeader Then Throw New InvalidDataException(_SID(SID.ERROR_wrong_file_type))
+        Dim lines As String()
+        Try
+            lines = File.ReadAllLines(fileName)
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+            MsgBoxError(ex.Message, 0)
+            Return
+        End Try
+        If lines.Length = 0 OrElse lines(0) <> fileHeader Then
+            MsgBoxError_wrong_file_type()
+            Return
+        End If
         For Each line As String In lines.Skip(1)
             Dim i As Integer = line.IndexOf("="c)
             If i < 0 Then Continue For

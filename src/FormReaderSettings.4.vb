@@ -519,6 +519,7 @@ Partial Public Class FormReaderSettings
         modTranslation.setCaptions_form(Me, ToolTip1)
         modTranslation.setCaptions_toolstrip(ContextMenuUpdate, CStr(Me.Tag))
         setParameterControlsCaptions()
+        initQuickMenuControls()
         updateListBoxCategory()
         fillComboBoxCustomFieldDelimiter()
         fillComboBoxCustomFormatInitialCharacter()

@@ -168,6 +168,35 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub QuickMenuShowsItsFunctionsByNameAndUploadsAChoice()
+        Using s As StandIn = connectAndOpenReaderSettings()
+            With myFormReaderSettings
+                .ListBoxReaderSettings.SelectedItem = .TabPageReaderQuickMenu
+                Dim combo As ComboBox = .UcComboText1.ComboBox1
+                Assert.Equal("Read tags", combo.Text)
+                combo.SelectedIndex = combo.FindStringExact("Print")
+                .ButtonUpload.PerformClick()
+            End With
+            Assert.Equal("5,Read", readerValue("QMenu0"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadingAFileOfAnotherKindShowsAnErrorAndKeepsTheValues()
+        Using s As StandIn = connectAndOpenReaderSettings()
+            Dim file As String = Path.Combine(myPath.Path_configuration, "bad.alSettings")
+            IO.File.WriteAllText(file, "just some text")
+            AnswerFileDialog(file)
+            Dialogs.AnswerNext(DialogResult.OK)
+            myFormReaderSettings.MenuItemLoad.PerformClick()
+            Assert.Contains("Wrong file type", Dialogs.seen.Last)
+            Assert.Equal(2, parameterControl("AudioVolume").ItemData)
+            Assert.Equal("barn", parameterControl("WlanSSID").ComboBox1.Text)
+            Assert.True(main.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClosingStoresTheBoundsTheNextStartRestores()
         main.SetBounds(40, 30, 900, 650)
         pump(100)

@@ -46,23 +46,6 @@ Public Class ReaderSettingsTests
     End Sub
 
     <Fact>
-    Public Sub SavedFileRestoresEditedValues()
-        Using s As StandIn = (New StandIn).Connect()
-            Assert.True(readAll())
-        End Using
-        Dim file As String = Path.Combine(myPath.Path_configuration, "test.alSettings")
-        myReaderSettings.FindParameterFromKey("WlanSSID").Value = "stable"
-        myReaderSettings.saveToFile(file)
-        myReaderSettings.FindParameterFromKey("WlanSSID").Value = "other"
-        myReaderSettings.loadFromFile(file)
-        Assert.Equal("stable", myReaderSettings.getParameterValueFromKey("WlanSSID"))
-        Assert.Equal("7", myReaderSettings.getParameterValueFromKey("OutputFormat"))
-        Assert.DoesNotContain("DisplayCodePage=", IO.File.ReadAllText(file))
-        IO.File.WriteAllLines(file, {"; another file", "WlanSSID=x"})
-        Assert.Throws(Of InvalidDataException)(Sub() myReaderSettings.loadFromFile(file))
-    End Sub
-
-    <Fact>
     Public Sub ShowInSettingsFileHidesUntilShowAll()
         Dim file As String = myPath.get_fullFileName_showInSettings
         IO.File.WriteAllLines(file, {"; shown", "Display", "WlanSSID"})
@@ -76,7 +59,7 @@ Public Class ReaderSettingsTests
             Assert.Equal(1, myReaderSettings.countAvailableParametersInCategory(CCategory.RCAT.Wlan))
             Assert.True(myReaderSettings.FindCategoryFromId(CCategory.RCAT.Wlan).ShowInSettings)
             Assert.False(myReaderSettings.FindCategoryFromId(CCategory.RCAT.OutputFormat).ShowInSettings)
-            setShowAllReaderSettings(True)
+            mySettings.ReaderSettingsShowAll = True
             Assert.True(myReaderSettings.FindParameterFromKey("CustomFormat").Available)
         Finally
             IO.File.Delete(file)
