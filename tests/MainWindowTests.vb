@@ -197,6 +197,24 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SerialDeviceThatComesAndGoesShowsOnTheConnectionPage()
+        Dim device As String = "/dev/ttyUSB7"
+        Assert.False(IO.File.Exists(device))
+        Try
+            Process.Start("ln", "-s /dev/null " & device).WaitForExit()
+            pump(1500)
+            click(main.CheckBoxConnection)
+            Assert.Contains(device, myFormConnection.ComboBoxPort.Items.Cast(Of String))
+        Finally
+            IO.File.Delete(device)
+        End Try
+        pump(1500)
+        click(main.CheckBoxMemory)
+        click(main.CheckBoxConnection)
+        Assert.DoesNotContain(device, myFormConnection.ComboBoxPort.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
     Public Sub ClosingStoresTheBoundsTheNextStartRestores()
         main.SetBounds(40, 30, 900, 650)
         pump(100)
