@@ -9,6 +9,10 @@ Public Class FormPage
     Protected ReadOnly m_id As Integer
     Private WithEvents broadcaster As CBroadCaster = myBroadCaster
     Private m_activated As Boolean
+    Private m_listView As ListView
+    Private m_listId As Integer
+    Private m_displaySequence As Func(Of CItemSequence)
+    Private Const COLUMN_WIDTH As Integer = 120
     Friend ReadOnly LabelTitle As New Label With {.Dock = DockStyle.Top, .Height = 40, .Font = New Font(SystemFonts.DefaultFont.FontFamily, 14), .Tag = 1}
 
     Public Sub New(ByVal menuId As Integer, ByVal formId As FormID, ByVal title As String)
@@ -31,6 +35,13 @@ Public Class FormPage
             Activate()
             If Not m_activated Then OnActivated(EventArgs.Empty)
         End If
+        If m_listView Is Nothing Then Return
+        Select Case messageId
+            Case CBroadCaster.BroadcastMessageId.MSG_LISTVIEW_COLUMN_ORDER_CHANGED
+                If iParameter = m_listId Then showColumns()
+            Case CBroadCaster.BroadcastMessageId.MSG_AUTOSIZELISTVIEWCOLUMNS_CHANGED
+                If mySettings.AutoSizeListViewColumns Then listViewAutoResizeColumns(m_listView)
+        End Select
     End Sub
 
     Protected Overrides Sub OnActivated(ByVal e As EventArgs)
@@ -52,18 +63,41 @@ Public Class FormPage
         MyBase.Dispose(disposing)
     End Sub
 
-    ''' <summary>A list view filling the page, with the given columns.</summary>
-    Protected Function addListView(ByVal ParamArray columns As ColumnHeader()) As ListView
+    ''' <summary>
+    ''' A list view filling the page, with the given columns, which show the shown fields of the
+    ''' display sequence in its order: now, and whenever MSG_LISTVIEW_COLUMN_ORDER_CHANGED names the
+    ''' list by the id the options dialog gives it. With auto-size on, they fit their content and
+    ''' header when MSG_AUTOSIZELISTVIEWCOLUMNS_CHANGED arrives.
+    ''' </summary>
+    Protected Function addListView(ByVal listId As Integer, ByVal displaySequence As Func(Of CItemSequence), ByVal ParamArray columns As ColumnHeader()) As ListView
         Dim lv As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
         lv.Columns.AddRange(columns)
         Controls.Add(lv)
         lv.BringToFront()
+        m_listView = lv
+        m_listId = listId
+        m_displaySequence = displaySequence
+        showColumns()
         Return lv
     End Function
 
+    ''' <summary>A column of no field of the sequence is hidden as a hidden field is; a field shown again gets a width.</summary>
+    Private Sub showColumns()
+        Dim keys As String() = m_displaySequence().getAllItemKeys
+        For Each c As ColumnHeader In m_listView.Columns
+            If Not keys.Contains(c.Name, StringComparer.OrdinalIgnoreCase) Then
+                c.Name = c.Name.ToLowerInvariant
+                c.Width = 0
+            ElseIf c.Width = 0 Then
+                c.Width = COLUMN_WIDTH
+            End If
+        Next
+        lv_reorderColumns(m_listView, keys)
+    End Sub
+
     ''' <summary>A column named after its field key, its caption keyed by its tag.</summary>
     Protected Shared Function column(ByVal key As String, ByVal tag As Integer, ByVal text As String) As ColumnHeader
-        Return New ColumnHeader With {.Name = key, .Tag = tag, .Text = text, .Width = 120}
+        Return New ColumnHeader With {.Name = key, .Tag = tag, .Text = text, .Width = COLUMN_WIDTH}
     End Function
 End Class
 
@@ -76,7 +110,8 @@ Public Class FormAlertList
 
     Public Sub New(ByVal menuId As Integer)
         MyBase.New(menuId, FormID.FID_ALERTLIST, "Alert list")
-        ListViewAlertList = addListView(column("SN", 10, "No."), ColumnHeaderAlertNumber, ColumnHeaderAlertText)
+        ' 4, 3 and 2 name the alert list, the link list and the recorded data in the options dialog's broadcasts.
+        ListViewAlertList = addListView(4, Function() New CItemSequenceAlertListDisplay(mySettings.DisplayItemSequenceAlertList), column("SN", 10, "No."), ColumnHeaderAlertNumber, ColumnHeaderAlertText)
     End Sub
 End Class
 
@@ -90,7 +125,7 @@ Public Class FormLinkList
 
     Public Sub New(ByVal menuId As Integer)
         MyBase.New(menuId, FormID.FID_LINKLIST, "Link list")
-        ListViewLinkList = addListView(column("SN", 10, "No."), ColumnHeaderLinkListEID, ColumnHeaderLinkListVID, ColumnHeaderLinkListAlert)
+        ListViewLinkList = addListView(3, Function() New CItemSequenceLinkListDisplay(mySettings.DisplayItemSequenceLinkList), column("SN", 10, "No."), ColumnHeaderLinkListEID, ColumnHeaderLinkListVID, ColumnHeaderLinkListAlert)
     End Sub
 End Class
 
@@ -111,7 +146,7 @@ Public Class FormMemory
 
     Public Sub New(ByVal menuId As Integer)
         MyBase.New(menuId, FormID.FID_MEMORY, "Recorded data")
-        ListViewMemory = addListView(column("SN", 10, "No."), ColumnHeaderDate, ColumnHeaderTime, ColumnHeaderEID, ColumnHeaderVID, ColumnHeaderAlert, ColumnHeaderTagType,
+        ListViewMemory = addListView(2, Function() New CItemSequenceMemoryDisplay(mySettings.DisplayItemSequenceMemory), column("SN", 10, "No."), ColumnHeaderDate, ColumnHeaderTime, ColumnHeaderEID, ColumnHeaderVID, ColumnHeaderAlert, ColumnHeaderTagType,
                                      ColumnHeaderJdWeight, ColumnHeaderJdBarcode, ColumnHeaderJdBarcodeType, ColumnHeaderJdTemperature)
     End Sub
 End Class

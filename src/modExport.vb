@@ -7,11 +7,19 @@ Public Module modExport
     Public Const textTab As String = "<TAB>"
     Public Const textSpace As String = "<SPACE>"
 
-    ''' <summary>The caption key of a field: the column header of the list page that shows it.</summary>
-    Public Function fieldCaptionKey(ByVal key As String) As String
-        Dim tag As Integer = Array.IndexOf({"SN", "DATE", "TIME", "EID", "VID", "AT", "TT", "JDW", "JDB", "JDBT", "JDT", "AN"}, key.ToUpperInvariant)
-        If tag = 11 Then Return FormID.FID_LINKLIST & ".21"
-        Return FormID.FID_MEMORY & "." & (tag + 10)
+    ''' <summary>
+    ''' The caption key of a field: the column header of the list page that shows it. Every page
+    ''' tags a field's column alike, from 10 for SN to 21 for AN.
+    ''' </summary>
+    Public Function fieldCaptionKey(ByVal page As FormID, ByVal key As String) As String
+        Return page & "." & (Array.IndexOf({"SN", "DATE", "TIME", "EID", "VID", "AT", "TT", "JDW", "JDB", "JDBT", "JDT", "AN"}, key.ToUpperInvariant) + 10)
+    End Function
+
+    ''' <summary>The list page of the fields: only the recorded data have a date, only the link list besides has tag numbers.</summary>
+    Private Function listPage(ByVal fields As IEnumerable(Of String)) As FormID
+        If fields.Contains("DATE", StringComparer.OrdinalIgnoreCase) Then Return FormID.FID_MEMORY
+        If fields.Contains("EID", StringComparer.OrdinalIgnoreCase) Then Return FormID.FID_LINKLIST
+        Return FormID.FID_ALERTLIST
     End Function
 
     Private Function realSeparator(ByVal separator As String) As String
@@ -42,7 +50,8 @@ Public Module modExport
     End Function
 
     Private Function buildHeaders(ByVal sequence As CItemSequence, ByVal separator As String) As String
-        Return String.Join(realSeparator(separator), sequence.getShownItemKeys.Select(Function(k) getCaption(fieldCaptionKey(k))))
+        Dim page As FormID = listPage(sequence.getAllItemKeys)
+        Return String.Join(realSeparator(separator), sequence.getShownItemKeys.Select(Function(k) getCaption(fieldCaptionKey(page, k))))
     End Function
 
     Public Function buildColumnHeadersAlertList(ByVal sequence As String, ByVal separator As String) As String
@@ -69,12 +78,13 @@ Public Module modExport
             If wanted.Contains(key.ToUpperInvariant) AndAlso Not ordered.Any(Function(k) k.ToUpperInvariant = key.ToUpperInvariant) Then ordered.Add(key)
         Next
         ordered.AddRange(fields.Where(Function(f) Not ordered.Any(Function(k) k.ToUpperInvariant = f.ToUpperInvariant)))
+        Dim page As FormID = listPage(fields)
         With listView
             .BeginUpdate()
             .Items.Clear()
             For Each key As String In ordered
                 Dim upper As String = key.ToUpperInvariant
-                .Items.Add(New ListViewItem(getCaption(fieldCaptionKey(upper))) With {.Name = upper, .Tag = fieldCaptionKey(upper), .Checked = (key = upper)})
+                .Items.Add(New ListViewItem(getCaption(fieldCaptionKey(page, upper))) With {.Name = upper, .Tag = fieldCaptionKey(page, upper), .Checked = (key = upper)})
             Next
             .EndUpdate()
         End With

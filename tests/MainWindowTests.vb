@@ -251,6 +251,30 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DisplayOptionsHideMoveAndFitTheListColumns()
+        click(main.CheckBoxAppSettings)
+        Dim header As String = Nothing
+        WhenShown(Of FormOptions)(Sub(f)
+                                      f.TreeView1.SelectedNode = f.TreeView1.Nodes.Find("16.111.0", True)(0)
+                                      f.ListViewDisplayFields.Items("VID").Checked = False
+                                      f.ListViewDisplayFields.Items("EID").Selected = True
+                                      f.ButtonFieldUpDisplay.PerformClick()
+                                      f.TreeView1.SelectedNode = f.TreeView1.Nodes.Find("16.117.0", True)(0)
+                                      header = f.TextBoxExamplePreviewExport.Lines(0)
+                                      f.ButtonOK.PerformClick()
+                                  End Sub)
+        allControls(myFormAppSettings).OfType(Of Button).First(Function(b) CStr(b.Tag) = "10").PerformClick()
+        Assert.Equal("No.,Alert,Alert text", header)
+        mySettings.AutoSizeListViewColumns = 1
+        main.Width += 20
+        With myFormMemory
+            Assert.Equal(0, .ColumnHeaderVID.Width)
+            Assert.True(.ColumnHeaderEID.DisplayIndex < .ColumnHeaderTime.DisplayIndex)
+            Assert.InRange(.ColumnHeaderDate.Width, 1, 119)
+        End With
+    End Sub
+
+    <Fact>
     Public Sub ReaderFirmwareUpdateRunsItsUpdateProgram()
         Dim updater As String = Path.Combine(myPath.Path_fwUpdates, "reader_v3.0.exe")
         IO.File.WriteAllText(updater, "#!/bin/sh" & vbLf & "echo reader update success" & vbLf)
