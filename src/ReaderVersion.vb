@@ -4,11 +4,8 @@
 Public Class ReaderVersion
     Public Enum ReaderModelConstants
         UNKNOWN = 0
-        AWR250
         AWR300
-        APR350
         APR500
-        APR550
     End Enum
 
     Private m_serialNumber As String = ""
@@ -36,7 +33,7 @@ Public Class ReaderVersion
     End Function
 
     Public Function IsApr500Family() As Boolean
-        Return ReaderModel = ReaderModelConstants.APR500 OrElse ReaderModel = ReaderModelConstants.APR550
+        Return ReaderModel = ReaderModelConstants.APR500
     End Function
 
     ''' <summary>Alphanumeric country codes on the printer came with firmware 2 of the APR500 family.</summary>

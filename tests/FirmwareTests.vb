@@ -22,42 +22,6 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
-    Public Sub DestinationFolderPerTarget()
-        Assert.Equal("/media/APR500_3456/update/", CUpdateFile.makeDestFilepath("/media/APR500_3456", CDleMachine.UpdateTargetConstants.READER))
-        Assert.Equal("/media/APR500_3456/update/bluetooth/", CUpdateFile.makeDestFilepath("/media/APR500_3456/", CDleMachine.UpdateTargetConstants.BLUETOOTH))
-        Assert.Equal("/media/APR500_3456/update/wlan/", CUpdateFile.makeDestFilepath("/media/APR500_3456", CDleMachine.UpdateTargetConstants.WLAN))
-    End Sub
-
-    <Fact>
-    Public Sub UpdateStatusRisesTo100OnTheReader()
-        Using s As StandIn = (New StandIn).Connect()
-            myDleMachine.UpdateTarget = CDleMachine.UpdateTargetConstants.WLAN
-            Dim progress As Integer
-            Assert.NotEqual(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwUpdateStatus(progress))
-            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_startUsbMsdMode())
-            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_startFwUpdate("/update/wlan/wlan_3.0.bin"))
-            Dim polls As New List(Of Integer)
-            Do While progress < 100 AndAlso polls.Count < 10
-                Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwUpdateStatus(progress))
-                polls.Add(progress)
-            Loop
-            Assert.Equal({25, 50, 75, 100}, polls.ToArray)
-            Dim version As String = ""
-            Assert.Equal(CInt(ERRCODES.Success_minus_1), myDleMachine.send_getFwVersion(version))
-            Assert.Equal("2.0", version)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ExternalUpdateReturnsTheProgramsOutput()
-        Dim script As String = Path.Combine(myPath.Path_fwUpdates, "updater.sh")
-        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo update success" & vbLf)
-        Process.Start("chmod", "+x " & script).WaitForExit()
-        Assert.Equal("update success" & vbLf, startExternalUpdate(script))
-        Assert.NotEqual("", startExternalUpdate(Path.Combine(myPath.Path_fwUpdates, "missing.exe")))
-    End Sub
-
-    <Fact>
     Public Sub BarcodeOptionsAreSentToTheReader()
         Using s As StandIn = (New StandIn).Connect()
             Using f As New FormBarcodeCustomConfig

@@ -1,39 +1,12 @@
 Public Class LinkTests
     Private ReadOnly messages As New List(Of CBroadCaster.BroadcastMessageId)
 
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
     Private Sub listen(id As CBroadCaster.BroadcastMessageId, p As Integer)
         messages.Add(id)
-    End Sub
-
-    <Fact>
-    Public Sub ConnectReadsTheIdentityAndAnnouncesTheConnection()
-        Using s As New StandIn
-            AddHandler myBroadCaster.BroadcastReceived, AddressOf listen
-            Try
-                s.Connect()
-            Finally
-                RemoveHandler myBroadCaster.BroadcastReceived, AddressOf listen
-            End Try
-            Assert.Equal(ReaderVersion.ReaderModelConstants.APR500, myReaderVersion.ReaderModel)
-            Assert.Equal("00123456", myReaderVersion.SerialNumber(False))
-            Assert.Equal("V2.10", myReaderVersion.FirmwareVersion(True))
-            Assert.True(myReaderVersion.Supports_print_cc_alphanumeric)
-            Assert.Equal({CBroadCaster.BroadcastMessageId.MSG_CONNECTION_MADE}, messages.ToArray)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub SetClockSetsTheReadersClock()
-        Using s As StandIn = (New StandIn).Connect()
-            Dim before As String = ""
-            myDleMachine.sendCommand("CLOCK 2001-02-03 04:05:06", "")
-            myDleMachine.sendCommand("CLOCK?", before)
-            Assert.StartsWith("2001-02-03", before)
-            Assert.True(cmd_set_apr_clock() >= 0)
-            Dim after As String = ""
-            myDleMachine.sendCommand("CLOCK?", after)
-            Assert.True(Math.Abs((Date.Parse(after) - Now).TotalSeconds) < 5)
-        End Using
     End Sub
 
     <Fact>

@@ -92,10 +92,12 @@ Public Class MainWindowTests
             Assert.Equal(2, parameterControl("AudioVolume").ItemData)
             Assert.Equal("barn", parameterControl("WlanSSID").ComboBox1.Text)
             Assert.Empty(findAll(myFormReaderSettings).OfType(Of ucParComboBox2).Where(Function(c) c.Key = "DisplayCodePage"))
-            Assert.Equal("Sprache", "Sprache")
+            Assert.Equal("Reader settings read", main.StatusLabelStatus.Text)
             parameterControl("AudioVolume").ComboBox1.SelectedValue = 3
+            parameterControl("WlanSSID").ComboBox1.Text = "meadow"
             myFormReaderSettings.ButtonUpload.PerformClick()
             Assert.Equal("3", readerValue("AudioVolume"))
+            Assert.Equal("meadow", readerValue("WlanSSID"))
             Assert.Equal("Reader settings set", main.StatusLabelStatus.Text)
             myDleMachine.setParameter("AudioVolume", "1")
             myFormReaderSettings.ButtonDownload.PerformClick()
@@ -125,11 +127,14 @@ Public Class MainWindowTests
                 .chkPrinterFormat_Time.Checked = True
                 .ButtonUpload.PerformClick()
                 Assert.Equal(CStr(69 Or 32), readerValue("PrinterFormatFlags"))
-                myDleMachine.setParameter("PrinterFormatFlags", "129")
+                myDleMachine.setParameter("PrinterFormatFlags", CStr(1 Or 4 Or 64 Or 128))
                 .ButtonDownload.PerformClick()
                 Assert.False(.chkPrinterFormat_Time.Checked)
                 Assert.True(.chkPrinterFormat_tagCounter.Checked)
-                Assert.Equal("1 000012345678", .LabelPrintExampleText.Text)
+                Assert.Equal("1 276 000012345678 30.03.17", .LabelPrintExampleText.Text)
+                myDleMachine.setParameter("PrinterFormatFlags", CStr(2 Or 4 Or 128 Or 1024 Or 2048 Or 65536))
+                .ButtonDownload.PerformClick()
+                Assert.Equal("#DE;3E8000BC614E", .LabelPrintExampleText.Text)
             End With
         End Using
     End Sub
@@ -159,6 +164,7 @@ Public Class MainWindowTests
             AnswerFileDialog(file)
             myFormReaderSettings.MenuItemSave.PerformClick()
             Assert.Contains("AudioVolume=3", IO.File.ReadAllLines(file))
+            Assert.DoesNotContain("DisplayCodePage=", IO.File.ReadAllText(file))
             parameterControl("AudioVolume").ComboBox1.SelectedValue = 1
             AnswerFileDialog(file)
             myFormReaderSettings.MenuItemLoad.PerformClick()
@@ -178,6 +184,19 @@ Public Class MainWindowTests
                 .ButtonUpload.PerformClick()
             End With
             Assert.Equal("5,Read", readerValue("QMenu0"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditedPrinterHeaderIsUploaded()
+        Using s As StandIn = connectAndOpenReaderSettings()
+            With myFormReaderSettings
+                .ListBoxReaderSettings.SelectedItem = .TabPageReaderSettingsPrinterHeaders
+                Assert.Equal("My Farm", .TextBoxPrinterHeader1.Text)
+                .TextBoxPrinterHeader2.Text = "Field 7"
+                .ButtonUpload.PerformClick()
+            End With
+            Assert.Equal("Field 7", readerValue("PrinterHeader2"))
         End Using
     End Sub
 
@@ -227,15 +246,52 @@ Public Class MainWindowTests
         endProgram(again)
     End Sub
 
+    ''' <summary>A file to drop, written in a folder of this test run outside the program's own.</summary>
+    Private Function fileToDrop(ByVal name As String, ParamArray lines As String()) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath, "selverix-drop-" & Process.GetCurrentProcess.Id)
+        Directory.CreateDirectory(folder)
+        IO.File.WriteAllLines(Path.Combine(folder, name), lines)
+        Return Path.Combine(folder, name)
+    End Function
+
+    ''' <summary>Drops the files on the main window, as the desktop does.</summary>
+    Private Sub drop(ParamArray files As String())
+        Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Form).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {e})
+    End Sub
+
     <Fact>
     Public Sub DroppedLanguageFileLandsInTheLanguageFolder()
-        Dim dropped As String = Path.Combine(Path.GetTempPath, "dropped.lng")
-        IO.File.WriteAllLines(dropped, {lng_file_header, "1.11=Daten"})
         IO.File.Delete(Path.Combine(myPath.Path_language, "dropped.lng"))
-        Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Form).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {e})
+        drop(fileToDrop("dropped.lng", lng_file_header, "1.11=Daten"))
         Assert.True(IO.File.Exists(Path.Combine(myPath.Path_language, "dropped.lng")))
         Assert.Contains("dropped.lng", myFormAppSettings.ComboBoxLanguage.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub DroppedShowInSettingsFileIsTakenAndAnotherNameRefused()
+        Try
+            Dialogs.AnswerNext(DialogResult.OK)
+            drop(fileToDrop("other.cfg", "Display"))
+            Assert.Contains("Wrong file type", Dialogs.seen.Last)
+            Assert.False(IO.File.Exists(myPath.get_fullFileName_showInSettings))
+            drop(fileToDrop(myPath.get_fileName_showInSettings, "Display"))
+            Assert.Equal({"Display"}, IO.File.ReadAllLines(myPath.get_fullFileName_showInSettings))
+        Finally
+            IO.File.Delete(myPath.get_fullFileName_showInSettings)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DroppedTaskProjectLandsInTheTasksFolderAndAnotherProgramsFileDoesNot()
+        Try
+            drop(fileToDrop("good.apr", New CTaskProject().fileHeader, "weigh"), fileToDrop("bad.apr", "; another program's file", "weigh"))
+            Assert.Equal({"good.apr"}, Directory.GetFiles(myPath.Path_taskDefinitions).Select(AddressOf Path.GetFileName))
+        Finally
+            For Each f As String In Directory.GetFiles(myPath.Path_taskDefinitions)
+                IO.File.Delete(f)
+            Next
+        End Try
     End Sub
 
     <Fact>
@@ -272,6 +328,9 @@ Public Class MainWindowTests
             Assert.True(.ColumnHeaderEID.DisplayIndex < .ColumnHeaderTime.DisplayIndex)
             Assert.InRange(.ColumnHeaderDate.Width, 1, 119)
         End With
+        mySettings.DisplayItemSequenceLinkList = "EID,sn,XY,EID,VID"
+        myBroadCaster.sendBroadCast(CBroadCaster.BroadcastMessageId.MSG_LISTVIEW_COLUMN_ORDER_CHANGED, 3)
+        Assert.Equal({"EID", "sn", "VID", "AN"}, myFormLinkList.ListViewLinkList.Columns.Cast(Of ColumnHeader).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name))
     End Sub
 
     <Fact>
@@ -293,7 +352,6 @@ Public Class MainWindowTests
             Assert.Contains("reader update success", Dialogs.seen.Last)
             Assert.True(main.Visible)
         End Using
-        IO.File.WriteAllText("/tmp/forms.txt", String.Join(vbLf, Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.FullName & " modal=" & f.Modal & " visible=" & f.Visible & " disposed=" & f.IsDisposed)))
         IO.File.Delete(updater)
     End Sub
 

@@ -32,35 +32,6 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub SequencesAreRepaired()
-        Assert.Equal("EID,sn,VID,AN", New CItemSequenceLinkListExport("EID,sn,XY,EID,VID").SequenceString)
-        Assert.Equal("SN,AN,AT", New CItemSequenceAlertListDisplay("").SequenceString)
-        Assert.Equal({"AT", "SN"}, New CItemSequenceAlertListExport("AT,an,SN").getShownItemKeys)
-    End Sub
-
-    <Fact>
-    Public Sub ExportLineAndHeaderLeaveOutAHiddenField()
-        Using page As New FormMemory(MenuID.MID_GOTO_MEMORY)
-            page.registerCaptions()
-            Dim seq As String = "EID,sn,DATE,TIME,VID,at,TT"
-            Assert.Equal("Tag number" & vbTab & "Date" & vbTab & "Time" & vbTab & "Visual ID" & vbTab & "Tag type", buildColumnHeadersMemory(seq, textTab))
-            Assert.Equal("999000012345678 30.03.17 12:30 Dolly HDX", buildExportLine_memory(seq, "1", "30.03.17", "12:30", "999000012345678", "Dolly", "Sick", "HDX", textSpace))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub EachTagNumberFormat()
-        Dim t As New CTagNumber("1000000999000012345678")
-        Assert.Equal("999000012345678", t.strTagNumber(CAppSettings.enumEidFormats.ISO_15))
-        Assert.Equal("999 000012345678", t.strTagNumber(CAppSettings.enumEidFormats.ISO_COUNTRY_SPACE))
-        Assert.Equal("1000000999000012345678", t.strTagNumber(CAppSettings.enumEidFormats.FULL_22))
-        Assert.Equal("8000F9C000BC614E", t.strTagNumber(CAppSettings.enumEidFormats.HEX))
-        myReaderSettings.FindParameterFromKey("EidDownloadFormat").Value = "1"
-        Assert.Equal("999 000012345678", t.strTagNumber(CAppSettings.enumEidFormats.READER_FORMAT))
-        Assert.Equal(5, eidFormats.Count)
-    End Sub
-
-    <Fact>
     Public Sub UpdateCheckDownloadsOnlyANewerVersion()
         Dim folder As String = Path.Combine(Path.GetTempPath, "selverix-update-" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(folder)

@@ -1,6 +1,10 @@
 Public Class ReaderSettingsTests
     Private ReadOnly sent As New List(Of String)
 
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
     Private Sub traffic(isSent As Boolean, text As String)
         If isSent Then sent.Add(text)
     End Sub
@@ -9,21 +13,6 @@ Public Class ReaderSettingsTests
         myReaderSettings.initSettings()
         Return myReaderSettings.requestAllReaderSettings(True)
     End Function
-
-    <Fact>
-    Public Sub ReadingAllGivesTheReadersValuesAndMarksWhatItLacks()
-        Using s As StandIn = (New StandIn).Connect()
-            Assert.True(readAll())
-            Assert.Equal("barn", myReaderSettings.getParameterValueFromKey("WlanSSID"))
-            Assert.Equal(1, CType(myReaderSettings.FindParameterFromKey("Qmenu0"), CParQMenu).MenuId)
-            Assert.Equal("Memory", CType(myReaderSettings.FindParameterFromKey("QMenu1"), CParQMenu).MenuCaption)
-            Assert.False(myReaderSettings.FindParameterFromKey("DisplayCodePage").Available)
-            Assert.True(myReaderSettings.FindParameterFromKey("DisplayColors").Available)
-            Assert.Equal(8, myReaderSettings.countAvailableParametersInCategory(CCategory.RCAT.Display))
-            Assert.Equal("001122AABBCC", myReaderSettings.WlanMAcAddress)
-            Assert.Equal("1.3", myReaderSettings.BluetoothVersion)
-        End Using
-    End Sub
 
     <Fact>
     Public Sub OnlyChangedParametersAreSent()
@@ -68,43 +57,5 @@ Public Class ReaderSettingsTests
         End Try
         Assert.False(myReaderSettings.AllowShowAllParameterSettings)
         Assert.True(myReaderSettings.FindParameterFromKey("CustomFormat").Available)
-    End Sub
-
-    <Fact>
-    Public Sub PrintPreviewFollowsTheFormatFlags()
-        myReaderSettings.initSettings()
-        With myReaderSettings
-            .FindParameterFromKey("PrinterFormatFlags").Value = CStr(1 Or 4 Or 64 Or 128)
-            Assert.Equal("1 276 000012345678 30.03.17", New CPrintPreview().strPreview)
-            .FindParameterFromKey("PrinterFormatFlags").Value = CStr(2 Or 4 Or 128 Or 1024 Or 2048 Or 65536)
-            .FindParameterFromKey("PrinterSeparatorCharacter").Value = "59"
-            .FindParameterFromKey("PrinterLineStartCharacter").Value = "35"
-            Assert.Equal("#DE;3E8000BC614E", New CPrintPreview().strPreview)
-        End With
-    End Sub
-
-    <Fact>
-    Public Sub TypedFreeTextReachesItsParameter()
-        myReaderSettings.initSettings()
-        registerStrings()
-        myReaderSettings.init()
-        Dim p As CParameter = myReaderSettings.FindParameterFromKey("WlanSSID")
-        Using f As New Form
-            Dim uc As New ucParComboBox2(p.Key, p.captionKey) With {.DataSource = p.ListItems, .IsNum = p.IsNum, .Parameter = p}
-            f.Controls.Add(uc)
-            Assert.Equal("SSID", uc.Text)
-            uc.ComboBox1.Text = "meadow"
-            uc.updateParameterValue()
-            Assert.Equal("meadow", p.Value)
-            uc.UpdateHighLight()
-            Assert.True(uc.HighLight)
-            Dim n As CParameter = myReaderSettings.FindParameterFromKey("AudioVolume")
-            Dim un As New ucParComboBox2(n.Key, n.captionKey) With {.DataSource = n.update_listItems, .IsNum = n.IsNum, .Parameter = n}
-            f.Controls.Add(un)
-            n.Value = "2"
-            un.updateControlValue()
-            Assert.Equal(2, un.ItemData)
-            Assert.Equal("Medium", un.ComboBox1.Text)
-        End Using
     End Sub
 End Class

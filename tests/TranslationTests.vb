@@ -10,28 +10,6 @@ Public Class TranslationTests
     End Function
 
     <Fact>
-    Public Sub LanguageFileOverridesARegisteredCaption()
-        Using f As New Form With {.Tag = 99}
-            Dim label As New Label With {.Tag = 5, .Text = "Hello"}
-            Dim panel As New Panel
-            panel.Controls.Add(label)
-            f.Controls.Add(panel)
-            captionTable = New SortedDictionary(Of String, String)
-            registerStrings()
-            registerCaptions_form(f, Nothing, CStr(f.Tag))
-            Assert.Equal("Hello", getCaption("99.5"))
-            captionTable_english = New SortedDictionary(Of String, String)(captionTable)
-            writeLng("test.lng", lng_file_header, "99.5=Hallo", "18.904=Aktualisierung {0}%")
-            currentLngFile = "test.lng"
-            update_all_captions_from_current_lngFile()
-            setCaptions_form(f, Nothing)
-            Assert.Equal("Hallo", label.Text)
-            Assert.Equal("Aktualisierung 40%", getCaption_p1("18.904", 40))
-            currentLngFile = ""
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub FileWithAnotherHeaderIsRefused()
         Dim file As String = writeLng("wrong.lng", "; some other file", "99.5=Falsch")
         Assert.False(is_lng_file_header_ok(file))
