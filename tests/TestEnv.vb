@@ -4,16 +4,24 @@
 Public Module TestEnv
     Private ReadOnly dataRoot As String = InitOnce()
 
+    ''' <summary>
+    ''' Mono makes the program's globals when it compiles a method that reads them, so the folder is
+    ''' set here and the settings are written in a method of their own.
+    ''' </summary>
     Private Function InitOnce() As String
         Dim root As String = Path.Combine(Path.GetTempPath, "selverix-tests-" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(root)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", root)
-        ' The program's update check reads a version file of this machine, and only where a test asks.
+        pointUpdateCheckAtThisMachine(root)
+        Return root
+    End Function
+
+    ''' <summary>The program's update check reads a version file of this machine, and only where a test asks.</summary>
+    Private Sub pointUpdateCheckAtThisMachine(ByVal root As String)
         IO.File.WriteAllLines(Path.Combine(root, "version.txt"), {"version=1.0.0", "setup=setup.sh"})
         mySettings.write_str("Update", "versionURL", New Uri(Path.Combine(root, "version.txt")).AbsoluteUri)
         mySettings.ProgramUpdateInterval = CConstants.ProgramUpdateInterval.Never
-        Return root
-    End Function
+    End Sub
 
     Public Sub Init()
         If dataRoot Is Nothing Then Throw New InvalidOperationException
