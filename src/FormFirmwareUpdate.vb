@@ -88,11 +88,13 @@ Public Class FormFirmwareUpdate
     End Sub
 
     ''' <summary>
-    ''' Clears the global reference set in Load, so other code can tell the form is gone.
+    ''' Clears the global reference set in Load, so other code can tell the form is gone, and
+    ''' restores auto-connect, however the form is closed.
     ''' </summary>
     Private Sub FormFirmwareUpdate_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         myBroadCaster.sendBroadCast(CBroadCaster.BroadcastMessageId.MSG_MODAL_WINDOW_CLOSED)
         myFormFirmwareUpdate = Nothing
+        autoConnectRestore()
     End Sub
 
     Private Sub FormFirmwareUpdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -335,7 +337,7 @@ Public Class FormFirmwareUpdate
         logLabel(getCaption("18.902"))
 
         Try
-            copyUpdateFile()
+            If CInt(copyUpdateFile()) <> ERRCODES.OK Then Return ERRCODES.err_copyFile
         Catch ex As Exception
             logRTB.SetColorsError()
             logRTB.Log(ex.Message)
@@ -409,8 +411,8 @@ Public Class FormFirmwareUpdate
         incrementProgressBar(10)
         traceX(1)
         ' The reader leaves its serial connection when it switches to drive mode. Auto-connect is
-        ' suspended so the app does not try to reconnect meanwhile; the failure path below
-        ' restores it.
+        ' suspended so the app does not try to reconnect meanwhile; the failure paths below
+        ' restore it.
         autoConnectSuspend(True)
         myConnection.Disconnect()
         errcode = Me.step_waitForDrive()
@@ -435,6 +437,7 @@ Public Class FormFirmwareUpdate
             If traceEnabled() Then
                 traceX("step_copyFile()failed")
             End If
+            autoConnectRestore()
             Return errcode
         End If
 
@@ -445,6 +448,7 @@ Public Class FormFirmwareUpdate
             If traceEnabled() Then
                 traceX("step_ejectDrive()failed")
             End If
+            autoConnectRestore()
             Return errcode
         End If
 
@@ -478,7 +482,7 @@ Public Class FormFirmwareUpdate
             incrementProgressBar(30)
             traceX(5)
         Else
-            logOk(True)
+            logOk(False)
             logRTB.AppendMode = CLogRTB.AppendModeConstants.AppendLine
             strLog = String.Format("wrong comport: {0} ({1})", Me.strUsbPortName, _
                                     Me.strUsbFriendlyName)
@@ -541,6 +545,9 @@ Public Class FormFirmwareUpdate
                 End If
             End If
             myDoEvents()
+            If bCancel Then
+                Return ERRCODES.err_canceled
+            End If
             Threading.Thread.Sleep(33)
             ' start with 100; be compatible with old code
             If nProgress <= 100 AndAlso Me.ProgressBar1.Maximum >= 100 + _
@@ -937,6 +944,7 @@ Public Class FormFirmwareUpdate
         f.Width = Me.LabelVersionUpdate.ClientSize.Width
         f.ShowDialog()
         Dim sel As CUpdateFile = f.SelectedUpdate
+        f.Dispose()
         If sel IsNot Nothing Then
             Me.updateFile = sel
             Me.switchCaptions()
@@ -952,7 +960,7 @@ Public Class FormFirmwareUpdate
     End Sub
 
     ''' <summary>
-    ''' Auto-connect was suspended in goto_page_wait and is restored only here.
+    ''' Auto-connect was suspended in goto_page_wait; closing restores it.
     ''' </summary>
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWait.Click
         Me.Close()

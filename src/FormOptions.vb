@@ -248,11 +248,13 @@ Public Class FormOptions
             ' reader settings
             If Not (CheckBoxReaderSettingsShowAll.Checked = .ReaderSettingsShowAllSettings) Then
                 .ReaderSettingsShowAllSettings = CheckBoxReaderSettingsShowAll.Checked
+                ' Stored before the broadcast, so its receivers read the new value.
+                mySettings.ReaderSettingsShowAll = .ReaderSettingsShowAllSettings
                 myBroadCaster.sendBroadCast(BroadcastMessageId.MSG_READERSETTINGS_CONFIG_CHANGED)
             End If
 
             ' program update options
-            .ProgramUpdateInterval = CType(ComboBoxProgramUpdateInterval.SelectedValue, CConstants.ProgramUpdateInterval)
+            If myAppSettings.hasFeatureCheckForProgramUpdate Then .ProgramUpdateInterval = CType(ComboBoxProgramUpdateInterval.SelectedValue, CConstants.ProgramUpdateInterval)
         End With
     End Sub
 

@@ -479,7 +479,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
         Dim iCmdRes As Integer = If(_quickMenu_upload(), 0, -1)
 
-        Dim cap As SID = SID.INFO_device_configuration_read_successfully
+        Dim cap As SID = SID.INFO_device_configuration_set_successfully
         If iCmdRes < 0 Then
             cap = SID.ERROR_failed_to_set_device_configuration
         End If
@@ -487,7 +487,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         myStatusBar.setText_Status(cap)
         set_control_enable(PanelGetSetQuickMenu, bEnabled)
         myStatusBar.ProgressbarVisible = bProgressBarVisible
-
+        Return If(iCmdRes < 0, enumCommandResult.RESULT_ERROR, enumCommandResult.RESULT_OK)
     End Function
 
     Private Sub LabelTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelTitle.Click

@@ -929,50 +929,55 @@ Partial Public Class FormReaderSettings
         If bUpdating Then Exit Sub
 
         Dim key As String
-        Dim par As CParQMenu
+        Dim par As CParameter
 
         For i = 0 To 10
             key = "QMenu" & i.ToString
-            par = CType(myReaderSettings.FindParameterFromKey(key), CParQMenu)
+            par = myReaderSettings.FindParameterFromKey(key)
             If par IsNot Nothing Then
-
-                par.MenuId = UcComboText1.itemData
-                par.MenuCaption = UcComboText1.itemText
+                Dim uc As ucComboText = CType(searchControlFromKeyInContainer(PanelQuickMenuConfig, key), ucComboText)
+                CType(par, CParQMenu).MenuId = uc.itemData
+                CType(par, CParQMenu).MenuCaption = uc.itemText
 
             End If
         Next
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterHeader2"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader1")
+        If par IsNot Nothing Then
+            par.Value = TextBoxPrinterHeader1.Text
+        End If
+
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader2")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterHeader2.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterHeader3"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader3")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterHeader3.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterHeader4"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader4")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterHeader4.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterHeader5"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader5")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterHeader5.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterHeader6"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterHeader6")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterHeader6.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterFooter1"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterFooter1")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterFooter1.Text
         End If
 
-        par = CType(myReaderSettings.FindParameterFromKey("PrinterFooter2"), CParQMenu)
+        par = myReaderSettings.FindParameterFromKey("PrinterFooter2")
         If par IsNot Nothing Then
             par.Value = TextBoxPrinterFooter2.Text
         End If

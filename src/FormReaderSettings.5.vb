@@ -382,7 +382,7 @@ Partial Public Class FormReaderSettings
             End If
             If CheckBoxCustomFormatTime.Checked Then
                 sb.Append(getCustomFormatFieldDelimiter(""))
-                sb.Append(Now.ToString("hh:mm:ss"))
+                sb.Append(Now.ToString("HH:mm:ss"))
             End If
 
             _result = sb.ToString
@@ -586,6 +586,7 @@ Partial Public Class FormReaderSettings
     Private Sub customBarcodeConfiguration()
         Dim f As New FormBarcodeCustomConfig
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub LabelBarcodeCustomConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelBarcodeCustomConfig.Click

@@ -32,6 +32,28 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub ShowAllIsStoredBeforeItsChangeIsAnnounced()
+        mySettings.ReaderSettingsShowAll = False
+        IO.File.WriteAllLines(myPath.get_fullFileName_showInSettings, {"Display"})
+        Dim heard As New List(Of Boolean)
+        Dim listener As CBroadCaster.BroadcastReceivedEventHandler = Sub(id, p) If id = CBroadCaster.BroadcastMessageId.MSG_READERSETTINGS_CONFIG_CHANGED Then heard.Add(mySettings.ReaderSettingsShowAll)
+        AddHandler myBroadCaster.BroadcastReceived, listener
+        Try
+            Using f As New FormOptions("16.118.0")
+                f.Show()
+                Application.DoEvents()
+                f.CheckBoxReaderSettingsShowAll.Checked = True
+                f.ButtonOK.PerformClick()
+            End Using
+        Finally
+            RemoveHandler myBroadCaster.BroadcastReceived, listener
+            IO.File.Delete(myPath.get_fullFileName_showInSettings)
+            mySettings.ReaderSettingsShowAll = False
+        End Try
+        Assert.Equal({True}, heard)
+    End Sub
+
+    <Fact>
     Public Sub UpdateCheckDownloadsOnlyANewerVersion()
         Dim folder As String = Path.Combine(Path.GetTempPath, "selverix-update-" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(folder)
