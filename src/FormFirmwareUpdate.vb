@@ -411,8 +411,8 @@ Public Class FormFirmwareUpdate
         incrementProgressBar(10)
         traceX(1)
         ' The reader leaves its serial connection when it switches to drive mode. Auto-connect is
-        ' suspended so the app does not try to reconnect meanwhile; the failure paths below
-        ' restore it.
+        ' suspended so the app does not try to reconnect meanwhile; the failure path below
+        ' restores it, and closing the dialog after any other failure does.
         autoConnectSuspend(True)
         myConnection.Disconnect()
         errcode = Me.step_waitForDrive()
@@ -437,7 +437,6 @@ Public Class FormFirmwareUpdate
             If traceEnabled() Then
                 traceX("step_copyFile()failed")
             End If
-            autoConnectRestore()
             Return errcode
         End If
 
@@ -448,7 +447,6 @@ Public Class FormFirmwareUpdate
             If traceEnabled() Then
                 traceX("step_ejectDrive()failed")
             End If
-            autoConnectRestore()
             Return errcode
         End If
 
