@@ -965,7 +965,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The result arrives in mySoftwareUpdater_DownloadVersionInfoCompleted; the settings key can
+    ''' The result arrives in mySoftwareUpdateChecker_DownloadVersionInfoCompleted; the settings key can
     ''' override the default version file location.
     ''' </summary>
     Private Sub searchForUpdatesInBackground()
@@ -1014,7 +1014,7 @@ Public Class Form1
     ''' <summary>
     ''' The checker is dropped after each completion, so a later check creates a new one.
     ''' </summary>
-    Private Sub mySoftwareUpdater_DownloadVersionInfoCompleted(e As System.Net.DownloadStringCompletedEventArgs) Handles mySoftwareUpdateChecker.DownloadVersionInfoCompleted
+    Private Sub mySoftwareUpdateChecker_DownloadVersionInfoCompleted(e As System.Net.DownloadStringCompletedEventArgs) Handles mySoftwareUpdateChecker.DownloadVersionInfoCompleted
 
         If mySoftwareUpdateChecker.isRemoteVersionInfoAvailable Then
             mySettings.SetProgramUpdateLastCheck(Date.MinValue)

@@ -960,7 +960,7 @@ Public Class FormFirmwareUpdate
     ''' <summary>
     ''' Auto-connect was suspended in goto_page_wait; closing restores it.
     ''' </summary>
-    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWait.Click
+    Private Sub ButtonWait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWait.Click
         Me.Close()
         autoConnectRestore()
     End Sub

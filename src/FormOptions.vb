@@ -261,7 +261,7 @@ Public Class FormOptions
     ''' <summary>
     ''' Sent on every way out: OK, Cancel, the close box and the update path in searchForUpdates.
     ''' </summary>
-    Private Sub FormConfigExportLinkList_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormOptions_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         myBroadCaster.sendBroadCast(BroadcastMessageId.MSG_MODAL_WINDOW_CLOSED)
     End Sub
 
@@ -381,7 +381,7 @@ Public Class FormOptions
         End Select
     End Sub
 
-    Private Sub FormConfigExportLinkList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' form caused flickering redrawing while load
         ' => make width different than planned width
         ' => resize after load will make real width
@@ -718,7 +718,7 @@ Public Class FormOptions
         e.Cancel = True
     End Sub
 
-    Private Sub FormConfigExport_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FormOptions_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         With Panel2
             .Top = Panel1.Top
             .Height = Panel1.Height
@@ -779,7 +779,7 @@ Public Class FormOptions
         End If
     End Sub
 
-    Private Sub FormConfigExport_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FormOptions_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' select tree view node if given in constructor call
         If m_selectedOptionsKey <> "" Then selectNode(m_selectedOptionsKey)
     End Sub

@@ -485,7 +485,7 @@ Partial Public Class FormReaderSettings
         TextBoxPrinterFooter2.Text = ""
     End Sub
 
-    Private Sub ButtonPrinterHeadersClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrinterHeadersClearFields.Click
+    Private Sub ButtonPrinterHeadersClearFields_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrinterHeadersClearFields.Click
         _clear_headers()
     End Sub
 
