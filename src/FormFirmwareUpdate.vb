@@ -300,7 +300,7 @@ Public Class FormFirmwareUpdate
     ''' <returns>error code</returns>
     ''' <remarks>switch reader to MSD-Mode
     ''' </remarks>
-    Public Function step_switchToMdsMode() As Integer
+    Public Function step_switchToMsdMode() As Integer
         strLog = "switchReaderToMsdMode..."
         logRTB.Log(strLog)
         logLabel(strLog)
@@ -401,7 +401,7 @@ Public Class FormFirmwareUpdate
         retrigger_connection_request_timeout()
 
         'set cursor state to correct mode
-        errcode = step_switchToMdsMode()
+        errcode = step_switchToMsdMode()
         If errcode <> modError.ERRCODES.Success_minus_1 Then
             If traceEnabled() Then
                 traceX("no ACK")
@@ -1009,25 +1009,25 @@ Public Class FormFirmwareUpdate
         Dim dstFile$ = ""
         Dim strAudioDir As String = System.IO.Path.Combine(driveReader.Name, "system\audio")
         Dim myDir As New IO.DirectoryInfo(myPath.Path_fwUpdates)
-        Dim fiImages As IO.FileInfo()
-        fiImages = myDir.GetFiles("*.wav")
-        For Each fiImage As IO.FileInfo In fiImages
-            If Not IO.File.Exists(fiImage.FullName) Then
+        Dim fiWavFiles As IO.FileInfo()
+        fiWavFiles = myDir.GetFiles("*.wav")
+        For Each fiWav As IO.FileInfo In fiWavFiles
+            If Not IO.File.Exists(fiWav.FullName) Then
                 Continue For
             End If
-            dstFile$ = IO.Path.Combine(strAudioDir, fiImage.Name)
+            dstFile$ = IO.Path.Combine(strAudioDir, fiWav.Name)
             ' Skips a file that already exists on the card with the same length. Files are
             ' compared by size only, not by content.
             If IO.File.Exists(dstFile) _
-                    AndAlso fiImage.Length = My.Computer.FileSystem.GetFileInfo(dstFile).Length Then
+                    AndAlso fiWav.Length = My.Computer.FileSystem.GetFileInfo(dstFile).Length Then
                 Continue For
             End If
             Try
-                copyUpdateFile(fiImage.FullName, dstFile)
+                copyUpdateFile(fiWav.FullName, dstFile)
             Catch ex As Exception
                 myLogFile.Log_ex(ex)
             End Try
-        Next fiImage
+        Next fiWav
 
         Return 0
     End Function

@@ -1336,20 +1336,20 @@ Public Class FormOptions
     ''' <summary>
     ''' Guard against re-entry: setting a width inside ColumnWidthChanged raises that event again.
     ''' </summary>
-    Private w As Boolean
+    Private bSettingColumnWidth As Boolean
 #End Region ' "Declarations"
 
     Private Sub ListViewPreview_ColumnWidthChanged(sender As Object, e As ColumnWidthChangedEventArgs) Handles ListViewPreview.ColumnWidthChanged
-        If Not w Then
+        If Not bSettingColumnWidth Then
             Dim ch As ColumnHeader =
                     ListViewPreview.Columns(e.ColumnIndex)
             If Not (ch Is Nothing) Then
                 ' Columns whose Name contains lower-case letters are held at width 0. All columns
                 ' added in updatePreviewDisplay have upper-case names.
                 If (ch.Name <> ch.Name.ToUpper) Then
-                    w = True
+                    bSettingColumnWidth = True
                     ch.Width = 0
-                    w = False
+                    bSettingColumnWidth = False
                 End If
             End If
         End If

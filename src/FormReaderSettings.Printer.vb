@@ -418,54 +418,54 @@ Partial Public Class FormReaderSettings
     ''' since vbCrLf is appended before AppendLine. The tag lines in between are fixed sample data.
     ''' </summary>
     Private Sub _show_preview_headers()
-        Dim x As New Text.StringBuilder
+        Dim sb As New Text.StringBuilder
 
         ' Headers
         If 0 <> TextBoxPrinterHeader1.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader1.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader1.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterHeader2.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader2.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader2.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterHeader3.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader3.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader3.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterHeader4.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader4.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader4.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterHeader5.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader5.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader5.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterHeader6.TextLength Then
-            x.AppendLine(TextBoxPrinterHeader6.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterHeader6.Text & vbCrLf)
         End If
 
-        x.AppendLine("Group 1")
-        x.AppendLine("# 1 980 000012345678")
-        x.AppendLine("# 2 980 000034567890")
-        x.AppendLine("# 3 980 000000000276")
-        x.AppendLine()
+        sb.AppendLine("Group 1")
+        sb.AppendLine("# 1 980 000012345678")
+        sb.AppendLine("# 2 980 000034567890")
+        sb.AppendLine("# 3 980 000000000276")
+        sb.AppendLine()
 
-        x.AppendLine("My Farm")
-        x.AppendLine("# 1 980 000884532411")
-        x.AppendLine("# 1 980 000884532412")
-        x.AppendLine()
+        sb.AppendLine("My Farm")
+        sb.AppendLine("# 1 980 000884532411")
+        sb.AppendLine("# 1 980 000884532412")
+        sb.AppendLine()
 
         ' Footer
         If 0 <> TextBoxPrinterFooter1.TextLength Then
-            x.AppendLine(TextBoxPrinterFooter1.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterFooter1.Text & vbCrLf)
         End If
 
         If 0 <> TextBoxPrinterFooter2.TextLength Then
-            x.AppendLine(TextBoxPrinterFooter2.Text & vbCrLf)
+            sb.AppendLine(TextBoxPrinterFooter2.Text & vbCrLf)
         End If
 
-        LabelPrinterPreviewHeaders.Text = x.ToString
+        LabelPrinterPreviewHeaders.Text = sb.ToString
 
     End Sub
 
@@ -989,15 +989,15 @@ Partial Public Class FormReaderSettings
     ''' Forces the model and show-all flag so every setting gets a control. Both are restored
     ''' afterwards, while the controls built in between stay on screen.
     ''' </summary>
-    Private Sub dummyTest()
-        Dim b As Boolean
-        Dim p_rVersion As ReaderVersion.ReaderModelConstants
+    Private Sub showAllSettingsInTranslationMode()
+        Dim bShowAll As Boolean
+        Dim readerModel As ReaderVersion.ReaderModelConstants
 
         ' force display all settings
         setShowAllReaderSettings(True)
 
-        b = myReaderSettings.ShowAllParametersInSettings
-        p_rVersion = myReaderVersion.ReaderModel
+        bShowAll = myReaderSettings.ShowAllParametersInSettings
+        readerModel = myReaderVersion.ReaderModel
         myReaderVersion.ReaderModel = ReaderVersion.ReaderModelConstants.AWR300
         myReaderSettings.ShowAllParametersInSettings = True
         myReaderSettings.initSettings()
@@ -1009,8 +1009,8 @@ Partial Public Class FormReaderSettings
             .BringToFront()
         End With
 
-        myReaderVersion.ReaderModel = p_rVersion
-        myReaderSettings.ShowAllParametersInSettings = b
+        myReaderVersion.ReaderModel = readerModel
+        myReaderSettings.ShowAllParametersInSettings = bShowAll
 
     End Sub
 
@@ -1019,7 +1019,7 @@ Partial Public Class FormReaderSettings
     ''' </summary>
     Private Sub ButtonShowAllSettingsInTranslationMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonShowAllSettingsInTranslationMode.Click
         If translationToolActive Then
-            dummyTest()
+            showAllSettingsInTranslationMode()
         End If
 
     End Sub
