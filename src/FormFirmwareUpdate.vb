@@ -337,7 +337,7 @@ Public Class FormFirmwareUpdate
         logLabel(getCaption("18.902"))
 
         Try
-            If CInt(copyUpdateFile()) <> ERRCODES.OK Then Return ERRCODES.err_copyFile
+            If copyUpdateFile() <> ERRCODES.OK Then Return ERRCODES.err_copyFile
         Catch ex As Exception
             logRTB.SetColorsError()
             logRTB.Log(ex.Message)
@@ -672,7 +672,7 @@ Public Class FormFirmwareUpdate
     ''' modError.ERRCODES.err_SystemError more than 1 drive detected
     ''' modError.ERRCODES.err_timeout no matching drive within the timeout interval
     '''</remarks>
-    Private Function waitForDrive(ByVal volumeLabel As String)
+    Private Function waitForDrive(ByVal volumeLabel As String) As Integer
         driveReader = Nothing
         ' Polls every 100 ms for up to 15 s.
         Dim timeout& = System.Environment.TickCount + 15000
@@ -727,7 +727,7 @@ Public Class FormFirmwareUpdate
     ''' Exceptions are caught here and shown in a message box. The returned code is the only sign of
     ''' failure to the caller.
     ''' </summary>
-    Private Function copyUpdateFile() As Object
+    Private Function copyUpdateFile() As Integer
         Try
             copyUpdateFile(m_strSourceFile, m_strDestFile)
         Catch ex As Exception

@@ -399,7 +399,7 @@ Public Class FormOptions
         valuesToControls()
         bUpdating = False
 
-        If (translationToolActive) Then addTranslationMouseHandlers(CType(Me, Form))
+        If (translationToolActive) Then addTranslationMouseHandlers(Me)
 
         ' Runs after valuesToControls because it rebinds the EID format combo boxes and restores
         ' their selected index. The example labels are then refreshed from that selection.
@@ -898,9 +898,7 @@ Public Class FormOptions
     Private Sub updatePreviewAlertListExport()
         Dim sb As System.Text.StringBuilder = New StringBuilder()
         With optionValues
-            ' CInt of a Boolean gives -1 or 0, so the header line is added exactly when the option
-            ' is True.
-            If CInt(.ExportColumnHeaderAlertList) Then sb.AppendLine(buildColumnHeadersAlertList(.ExportItemSequenceAlertList, .ExportSeparatorAlertList))
+            If .ExportColumnHeaderAlertList Then sb.AppendLine(buildColumnHeadersAlertList(.ExportItemSequenceAlertList, .ExportSeparatorAlertList))
 
             sb.AppendLine(buildPreviewLineAlertListExport("1", "1", getCaption("16.220.0")))
             sb.AppendLine(buildPreviewLineAlertListExport("2", "25", getCaption("16.221.0")))
@@ -925,7 +923,7 @@ Public Class FormOptions
 
         Dim sb As StringBuilder = New StringBuilder()
         With optionValues
-            If CInt(.ExportColumnHeaderLinkList) Then sb.AppendLine(buildColumnHeadersLinkList(.ExportItemSequenceLinkList, .ExportSeparatorLinkList))
+            If .ExportColumnHeaderLinkList Then sb.AppendLine(buildColumnHeadersLinkList(.ExportItemSequenceLinkList, .ExportSeparatorLinkList))
 
             sb.AppendLine(buildPreviewLineLinkListExport("1", eidUdt1, "12345678", "0"))
             sb.AppendLine(buildPreviewLineLinkListExport("2", eidUdt2, getCaption("16.223.0"), "11"))
@@ -956,7 +954,7 @@ Public Class FormOptions
 
         With optionValues
 
-            If CInt(.ExportColumnHeaderMemory) Then sb.AppendLine(buildColumnHeadersMemory(.ExportItemSequenceMemory, .ExportSeparatorMemory))
+            If .ExportColumnHeaderMemory Then sb.AppendLine(buildColumnHeadersMemory(.ExportItemSequenceMemory, .ExportSeparatorMemory))
 
             ' With joined data the longer buildPreviewLine overload adds weight, barcode, barcode
             ' type and temperature fields.
@@ -1011,7 +1009,7 @@ Public Class FormOptions
         Dim sb As StringBuilder = New StringBuilder()
         With optionValues
 
-            If CInt(.ExportColumnHeaderTaskData) Then
+            If .ExportColumnHeaderTaskData Then
                 sb.AppendLine(buildPreviewLineTaskdataExport(columnHeaders))
             End If
 
@@ -1044,7 +1042,7 @@ Public Class FormOptions
     ''' </summary>
     Private Sub ListViewDisplayFields_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListViewDisplayFields.ItemChecked
         With e.Item
-            Select Case CStr(.Name)
+            Select Case .Name
 
                 ' alertlist: always show AN and AT
                 Case "AN"
@@ -1376,7 +1374,7 @@ Public Class FormOptions
             If (n Is Nothing) Then
                 myFormTranslationTool.trackClear()
             Else
-                myFormTranslationTool.trackKey(CStr(n.Name))
+                myFormTranslationTool.trackKey(n.Name)
             End If
 
         End If

@@ -3,7 +3,7 @@ Partial Public Class FormReaderSettings
 
     Private availableControls As List(Of Control) = New List(Of Control)
     Private backColor_readerSettings As Color = SystemColors.Control
-    Private foreColor_listBoxInactive = SystemColors.GrayText
+    Private foreColor_listBoxInactive As Color = SystemColors.GrayText
 
     Private WithEvents broadcaster As CBroadCaster = myBroadCaster
 

@@ -32,7 +32,7 @@ Partial Public Class FormReaderSettings
         End With
 
 
-        If _format.isBitMaskSet(&H1) = True Then
+        If _format.isBitMaskSet(&H1) Then
             rbCustomFormatICodeFormatted.Checked = True
         Else
             rbCustomFormatICodeUnformatted.Checked = True

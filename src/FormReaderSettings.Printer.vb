@@ -54,7 +54,7 @@ Partial Public Class FormReaderSettings
             chkPrinterFormat_tearOffLine.Checked = flags.isBitMaskSet(4096)
             ' Bit 65536 selects index 1, a clear bit selects index 0. This depends on the item
             ' order built in updateComboBoxCcFormat.
-            ComboBoxPrinterFormat_ccFormat.SelectedIndex = CInt(IIf(flags.isBitMaskSet(65536), 1, 0))
+            ComboBoxPrinterFormat_ccFormat.SelectedIndex = If(flags.isBitMaskSet(65536), 1, 0)
         End If
 
         ' font size
@@ -150,7 +150,7 @@ Partial Public Class FormReaderSettings
             ' gives 450. Green is capped at 300 and red at the red panel's width. If charsPerLine
             ' is 0, the quotient is Infinity or NaN, CInt throws OverflowException, and the catch
             ' below reports it.
-            w_red = CInt(CDbl(w_panel * textLength) / CDbl(charsPerLine))
+            w_red = CInt(w_panel * textLength / charsPerLine)
             w_green = w_red
             If w_green > w_panel Then w_green = w_panel
             w_panel = PanelPrintExampleRed.Width
@@ -174,7 +174,7 @@ Partial Public Class FormReaderSettings
         Dim printerType As Integer = CInt(myReaderSettings.getParameterValueFromKey("PrinterType"))
         Dim fontSize As Integer = CInt(myReaderSettings.getParameterValueFromKey("PrinterFontSize"))
         Dim charsPerLine As Integer = getCharactersPerLine(printerType, fontSize)
-        Dim pGreen As Double = CDbl(LabelPrintExampleText.Text.Length / charsPerLine)
+        Dim pGreen As Double = LabelPrintExampleText.Text.Length / charsPerLine
         LabelPrintExampleGreen.Width = CInt(Panel1.Width * pGreen)
         LabelPrintExampleRed.Width = LabelPrintExampleGreen.Width
     End Sub
@@ -707,8 +707,8 @@ Partial Public Class FormReaderSettings
     ''' case-insensitive.
     ''' </summary>
     Private Function is_wlan_available() As Boolean
-        If True <> CBool(myReaderSettings.WlanMAcAddress.Length = 12) OrElse
-                True = CBool(myReaderSettings.WlanMAcAddress.ToUpper = "FFFFFFFFFFFF") Then
+        If myReaderSettings.WlanMAcAddress.Length <> 12 OrElse
+                myReaderSettings.WlanMAcAddress.ToUpper = "FFFFFFFFFFFF" Then
             Return False
         End If
 
@@ -719,11 +719,11 @@ Partial Public Class FormReaderSettings
     ''' Same rule as WLAN: exactly 12 characters and not all F.
     ''' </summary>
     Private Function is_bluetooth_available() As Boolean
-        If True <> CBool(myReaderSettings.BluetoothAddress.Length = 12) Then
+        If myReaderSettings.BluetoothAddress.Length <> 12 Then
             Return False
         End If
 
-        If True = (myReaderSettings.BluetoothAddress.ToUpper = "FFFFFFFFFFFF") Then
+        If myReaderSettings.BluetoothAddress.ToUpper = "FFFFFFFFFFFF" Then
             Return False
         End If
 
@@ -786,7 +786,7 @@ Partial Public Class FormReaderSettings
 
             ' find control from Key
             If 0 = StrComp(ip.Key, key, CompareMethod.Text) Then
-                Return CType(ip, Windows.Forms.Control)
+                Return uc
             End If
 
         Next

@@ -219,7 +219,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         ListBoxReaderSettings.ForeColor = SystemColors.WindowText
     End Sub
     Private Sub ListBoxReaderSettings_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.LostFocus
-        ListBoxReaderSettings.ForeColor = CType(foreColor_listBoxInactive, Color)
+        ListBoxReaderSettings.ForeColor = foreColor_listBoxInactive
     End Sub
     Private Sub ListBoxReaderSettings_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxReaderSettings.MouseLeave
         ListBoxMouseLeave(ListBoxReaderSettings)
@@ -326,9 +326,8 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         ' Re-read after writing, since the written settings can change the switch-off time.
         get_reader_switch_off_time()
 
-        ' IIf returns Object, so the result has to be cast back to SID under Option Strict On.
-        myStatusBar.setText_Status(CType(IIf(bCmdRes, SID.INFO_device_configuration_set_successfully, _
-                                             SID.ERROR_device_configuration_not_set), SID))
+        myStatusBar.setText_Status(If(bCmdRes, SID.INFO_device_configuration_set_successfully, _
+                                      SID.ERROR_device_configuration_not_set))
         myStatusBar.hide_Progressbar()
         transmission_start_stop_readersettings(False)
         update_controls_changed()
@@ -351,8 +350,8 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
         Dim bCmdRes As Boolean = myReaderSettings.setAllReaderSettings(True)
 
-        myStatusBar.setText_Status(CType(IIf(bCmdRes, SID.INFO_device_configuration_set_successfully, _
-                                             SID.ERROR_device_configuration_not_set), SID))
+        myStatusBar.setText_Status(If(bCmdRes, SID.INFO_device_configuration_set_successfully, _
+                                      SID.ERROR_device_configuration_not_set))
         myStatusBar.hide_Progressbar()
         transmission_start_stop_readersettings(False)
 
@@ -407,8 +406,8 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
 
         textValuesToControls()
 
-        myStatusBar.setText_Status(CType(IIf(bCmdRes, SID.INFO_device_configuration_read_successfully, _
-                                             SID.ERROR_failed_to_read_device_configuration), SID))
+        myStatusBar.setText_Status(If(bCmdRes, SID.INFO_device_configuration_read_successfully, _
+                                      SID.ERROR_failed_to_read_device_configuration))
         myStatusBar.hide_Progressbar()
         transmission_start_stop_readersettings(False)
 
@@ -452,8 +451,8 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
     End Sub
     Sub initQuickMenuControls()
         For Each ctrl As Control In PanelQuickMenuConfig.Controls
-            If TypeOf ctrl Is Selverix.ucComboText Then
-                initQuickMenuComboText(CType(ctrl, Selverix.ucComboText))
+            If TypeOf ctrl Is ucComboText Then
+                initQuickMenuComboText(CType(ctrl, ucComboText))
             End If
         Next
     End Sub
@@ -633,7 +632,7 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         For Each ctrl As Control In container.Controls
             If GetType(IParameterControl).IsAssignableFrom(ctrl.GetType) Then
                 If CType(ctrl, IParameterControl).Key = key Then
-                    Return (ctrl)
+                    Return ctrl
                 End If
             End If
             If ctrl.HasChildren Then
