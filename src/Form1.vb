@@ -259,8 +259,7 @@ Public Class Form1
         'if a tasks project exists in the tasks folder show it:
         Dim di As New System.IO.DirectoryInfo(myPath.Path_taskDefinitions)
         Dim aryFi As System.IO.FileInfo() = di.GetFiles("*.apr")
-        Dim fileNumber As Integer = aryFi.Length
-        If fileNumber > 0 Then
+        If aryFi.Length > 0 Then
             myAppSettings.FeatureTasksEnabled = True
         End If
 

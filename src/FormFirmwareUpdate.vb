@@ -883,7 +883,6 @@ Public Class FormFirmwareUpdate
         If Me.updateFile.FileType.ToLower() = ".exe" Then
             Me.Hide()
             myForm1.Visible = False
-            Dim ws As FormWindowState = myForm1.WindowState
             strOutput = startExternalUpdate(updateFile.FullFilename)
             myForm1.Visible = True
             Dim i As MsgBoxStyle = MsgBoxStyle.Information

@@ -419,9 +419,6 @@ Public Class FormOptions
 
         initListViewPreview()
 
-        For Each tabpage As TabPage In TabControlOptions.TabPages
-        Next
-
         ' set tab control appearance
         With TabControlOptions
             ' A fixed tab size with a one-pixel item height collapses the tab strip. Pages are

@@ -470,12 +470,6 @@ Partial Public Class FormReaderSettings
         ' True lists the Bluetooth and WLAN pages even before module availability is known.
         Me.init_listBoxCategories(True)
 
-        'quick menu items
-        Dim l As New List(Of ListItem)
-        For i = 1 To 255
-            l.Add(New ListItem(String.Format("{0} ({1})", Chr(i), i), i))
-        Next
-
         setPrinterFormatControlHandlers(Me.TabPageReaderSettingsPrinterFormat)
         setPrinterHeadersHandler()
         Me.initQuickMenuControls()

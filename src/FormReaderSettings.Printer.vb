@@ -133,8 +133,6 @@ Partial Public Class FormReaderSettings
             CType(uc, ucParComboBox2).updateParameterValue()
         End If
 
-        Dim preview As New CPrintPreview
-
         LabelPrintExampleText.Text = (New CPrintPreview).strPreview()
 
 
@@ -166,8 +164,6 @@ Partial Public Class FormReaderSettings
     End Sub
 
     Private Sub printerShowExampleLine_org()
-        Dim preview As New CPrintPreview
-
         LabelPrintExampleText.Text = (New CPrintPreview).strPreview()
 
 
@@ -539,13 +535,10 @@ Partial Public Class FormReaderSettings
     ''' captions appear.
     ''' </summary>
     Private Sub updateListBoxCategory()
-        Dim x As ListBox
-        x = ListBoxReaderSettings
-
-        For index = 0 To x.Items.Count - 1
-            If TypeOf x.Items(index) Is TabPage Then
-                Dim page As TabPage = CType(x.Items(index), TabPage)
-                x.Items(index) = page
+        For index = 0 To ListBoxReaderSettings.Items.Count - 1
+            If TypeOf ListBoxReaderSettings.Items(index) Is TabPage Then
+                Dim page As TabPage = CType(ListBoxReaderSettings.Items(index), TabPage)
+                ListBoxReaderSettings.Items(index) = page
             End If
         Next
     End Sub

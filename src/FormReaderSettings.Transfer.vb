@@ -202,8 +202,6 @@ Partial Public Class FormReaderSettings : Inherits System.Windows.Forms.Form
         ButtonUpload.Enabled = bIsConnected And bSettingsAvailable
 
 
-        Dim flags_PrinterFormat As New CFlags(myReaderSettings.getParameterValueFromKey("PrinterFormatFlags"))
-
         updateControls()
 
         ' This runs after updateControls, so it wins over any Enabled value set there. The combo
