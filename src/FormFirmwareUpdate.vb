@@ -537,8 +537,7 @@ Public Class FormFirmwareUpdate
                 nProgressLog = nProgress
                 ' Records whether the device ever reported real progress. This is what lets a
                 ' final value of 200 be accepted below.
-                If Not bAtLeastOneOfThem AndAlso nProgress > 0 AndAlso nProgress < _
-                      100 + 100 Then
+                If Not bAtLeastOneOfThem AndAlso nProgress > 0 AndAlso nProgress < 200 Then
                     bAtLeastOneOfThem = True
                 End If
             End If
@@ -1028,7 +1027,7 @@ Public Class FormFirmwareUpdate
             End Try
         Next fiWav
 
-        Return 0
+        Return ERRCODES.OK
     End Function
 
 End Class

@@ -988,9 +988,9 @@ Public Class FormOptions
 
         ' build eid in selected eid format
         Dim eidFormat As Integer = optionValues.EidExportFormat
-        ' For 999 the format is taken from the reader's EidDownloadFormat parameter; a negative
-        ' result falls back to format 0.
-        If eidFormat = 999 Then
+        ' For READER_FORMAT the format is taken from the reader's EidDownloadFormat parameter; a
+        ' negative result falls back to format 0.
+        If eidFormat = CAppSettings.enumEidFormats.READER_FORMAT Then
             eidFormat = myReaderSettings.getParameterIntValueFromKey("EidDownloadFormat")
             If eidFormat < 0 Then eidFormat = 0
         End If

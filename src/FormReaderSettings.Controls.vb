@@ -320,10 +320,10 @@ Partial Public Class FormReaderSettings
             sb.AppendLine("WLANVersion: " & myReaderSettings.WlanVersion)
             sb.AppendLine("ShowAll: " & myReaderSettings.ShowAllParametersInSettings)
 
-            Dim cat = myReaderSettings.FindCategoryFromId(9)
+            Dim cat = myReaderSettings.FindCategoryFromId(CCategory.RCAT.Wlan)
             sb.AppendLine("WLAN category: " & cat.ShowInSettings)
             For Each p In myReaderSettings.Items
-                If p.Category = 9 Then
+                If p.Category = CCategory.RCAT.Wlan Then
                     sb.AppendLine(p.Caption & ": " & p.Available & ", " & p.ShowInSettings & ", " & p.Value)
                 End If
             Next
