@@ -960,7 +960,6 @@ Public Class FormFirmwareUpdate
     ''' </summary>
     Private Sub ButtonWait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWait.Click
         Me.Close()
-        autoConnectRestore()
     End Sub
 
     Public Sub New()

@@ -935,47 +935,7 @@ Partial Public Class FormReaderSettings
             End If
         Next
 
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader1")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader1.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader2")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader2.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader3")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader3.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader4")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader4.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader5")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader5.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterHeader6")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterHeader6.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterFooter1")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterFooter1.Text
-        End If
-
-        par = myReaderSettings.FindParameterFromKey("PrinterFooter2")
-        If par IsNot Nothing Then
-            par.Value = TextBoxPrinterFooter2.Text
-        End If
-
-
+        printerHeaderControlsToValues()
     End Sub
 
     ''' <summary>
